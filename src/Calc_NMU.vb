@@ -75,7 +75,7 @@ Module Calc_NMU
 
                     Call Calculate_l()
                     'ここから
-                    If Jisin_Renamed(i).liquid_h > 0 Then
+                    If Jisin_Renamed(0).liquid_h > 0 Then
                         i = 0
                         Call Smaxa_Calc(i)
                         Call Smax_Calc(i)
@@ -477,5 +477,44 @@ Module Calc_NMU
         Hcos = ((Exp(X / A) ^ A) + (Exp(-X / A) ^ A)) / 2
 
     End Function
+
+    ''' <summary>
+    ''' 許容屈曲角 θha (水平) と θva (鉛直) を度で求める。B, H は外幅と外高 (mm)、δa は
+    ''' 屈曲角に対する抜出し許容量 (mm)。θ = 2・sin⁻¹(δa / 2B)
+    ''' </summary>
+    Public Sub Calc_Ua(ByVal B As Double, ByVal H As Double, ByVal δa As Double, ByRef θha As Double, ByRef θva As Double)
+        θha = 2.0# * Arcsin(δa / (2.0# * B)) * 180.0# / PAI
+        θva = 2.0# * Arcsin(δa / (2.0# * H)) * 180.0# / PAI
+    End Sub
+
+    ''' <summary>
+    ''' ラジアンの角を度・分・秒の整数に分ける。秒は丸め、60 秒は分へ、60 分は度へ繰り上げる。
+    ''' </summary>
+    Public Sub Change_rad(ByVal rad As Double, ByRef deg As Short, ByRef min As Short, ByRef sec As Short)
+        Dim d As Double = rad * 180.0# / PAI
+        Dim m As Double
+        deg = Int(d)
+        m = (d - deg) * 60.0#
+        min = Int(m)
+        sec = Math.Round((m - min) * 60.0#)
+        If sec = 60 Then sec = 0 : min = min + 1
+        If min = 60 Then min = 0 : deg = deg + 1
+    End Sub
+
+    ''' <summary>
+    ''' 抜出し量と屈曲角 (Kozo = 2)。レベル1 (i = 0) と、LevelFlag = 2 ではレベル2 (i = 1) も。
+    ''' εgd = π / L'・U, δ = εgd・L×10³ (mm), θ = (2π / Ts)²・U / Vds²・L (rad)
+    ''' </summary>
+    Public Sub nukidasi()
+        Dim i As Short
+        For i = 0 To IIf(LevelFlag = 2, 1, 0)
+            Inro.εgdh(i) = PAI / T_data.L_dash * T_data.Uh(i)
+            Inro.εgdv(i) = PAI / T_data.L_dash * T_data.Uv(i)
+            Inro.δh(i) = Inro.εgdh(i) * C_Size.L * 1000.0#
+            Inro.δv(i) = Inro.εgdv(i) * C_Size.L * 1000.0#
+            Inro.θh_rad(i) = (2.0# * PAI / S_data.Ts) ^ 2 * T_data.Uh(i) / S_data.Vds ^ 2 * C_Size.L
+            Inro.θv_rad(i) = (2.0# * PAI / S_data.Ts) ^ 2 * T_data.Uv(i) / S_data.Vds ^ 2 * C_Size.L
+        Next
+    End Sub
 
 End Module

@@ -1450,6 +1450,7 @@ Module Define
         SysB_s = 0.25
 
         ' InputDatainit does not reset these, so they hold for the whole session.
+        PC_def.Initialize()
         PC_def.λ(0) = 0.003
         PC_def.λ(1) = 0.004
         PC_def.Eta = 0.85

@@ -9,6 +9,14 @@ Module FILOPEN
     Public LMARGIN As Short
     Public TMARGIN As Short
     Public FlgDirty As Short
+    ''' <summary>Indices into Jflag, one per input screen.</summary>
+    Public Enum DISPLM
+        a算定条件 = 0
+        b土被り = 1
+        c土圧_背面土圧 = 2
+        d活荷重 = 3
+        e断面形状 = 4
+    End Enum
 
     ''' <summary>
     ''' Starts a new design. It asks for confirmation only if one of the five input screens is

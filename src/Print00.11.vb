@@ -4,7 +4,7 @@ Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
 
-Module Print00
+Partial Module Print00
     ''' <summary>
     ''' Only one of g_f and g_p is read per call, chosen by the imgPrt argument. The other one may
     ''' be stale.
@@ -17,8 +17,6 @@ Module Print00
     ''' </summary>
     Public CurrentX As Integer
     Public CurrentY As Integer
-    Public drwFont11 As Font
-    Public drwFont14B As Font
 
     '-------------------------------------------------------------------------------
     '       目次の印刷

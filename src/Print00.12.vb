@@ -164,7 +164,7 @@ Partial Module Print00
                     ' This advances CurrentX by the measured width of the entry so that "Ｇ"
                     ' follows the text directly.
                     CurrentX = CurrentX + sz.Width
-                    Lprint(imgPrt, "Ｇ　", drwFont9)
+                    .DrawString("Ｇ　", drwFont9, Brushes.Black, CurrentX, CurrentY)
                     LLine(imgPrt, b, drwFont11)
                     b = "  " : Lprint(imgPrt, b, drwFont11, 17.7)
                     CurrentY = CurrentY + Prt.unit * 0.6

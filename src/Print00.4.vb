@@ -2,13 +2,7 @@ Option Compare Text
 
 Imports Microsoft.VisualBasic.PowerPacks
 
-Module Print00
-
-    Public g_f As System.Windows.Forms.PaintEventArgs
-    Public g_p As System.Drawing.Printing.PrintPageEventArgs
-
-    Public CurrentX, CurrentY As Integer
-    Public drwFont9, drwFont12 As Font
+Partial Module Print00
 
 
     '*************************************************

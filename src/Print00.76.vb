@@ -285,6 +285,6 @@ Partial Module Print00
         ' In the VB6 compatibility printer, ScaleMode 6 means millimetres.
         PrtN.ScaleMode = 6
         PrtN.ForeColor = QBColor(0)
-        PrtN.PaperSize = Printing.PaperKind.A4
+        PrtN.PaperSize = System.Drawing.Printing.PaperKind.A4
     End Sub
 End Module

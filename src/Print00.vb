@@ -43,7 +43,7 @@ Partial Module Print00
     Public Sub Lprint(ByVal imgPrt As String, _
                       ByRef msg As String, _
                       ByRef pVFont As Font, _
-                      ByRef X As Double)
+                      Optional ByRef X As Double = 1)
 
         ' Late-bound so one code path serves both event types, since each exposes Graphics. Any
         ' imgPrt other than "Printer" draws to the preview, and case is ignored under Option
@@ -88,11 +88,12 @@ Partial Module Print00
 
     End Sub
     ' 右寄せ印刷   右寄せ開始Ｘ座標を返す
+    Private CprintEndX As Double
     Public Sub Cprint(ByVal imgPrt As String, _
                       ByRef msg As String, _
                       ByRef pVFont As Font, _
-                      ByRef X As Double, _
-                      ByRef ReX As Double)
+                      Optional ByRef X As Double = Double.NaN, _
+                      Optional ByRef ReX As Double = 0)
 
         Dim M_size As New SizeF
         Dim p As Object
@@ -104,6 +105,8 @@ Partial Module Print00
         End If
 
 
+        ' An omitted X goes on right after the text the previous Cprint drew.
+        If Double.IsNaN(X) Then X = CprintEndX
         CurrentX = FILOPEN.LMARGIN + Define.Prt.unit * X
 
         p.Graphics.DrawString(msg, pVFont, Brushes.Black, CurrentX, CurrentY)
@@ -112,6 +115,7 @@ Partial Module Print00
 
         ' ReX comes back in the same units as X, e.g. X = 2, unit = 50, width 100 gives ReX = 4.
         ReX = X + M_size.Width / Define.Prt.unit
+        CprintEndX = ReX
 
     End Sub
 

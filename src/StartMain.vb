@@ -443,7 +443,7 @@ ErrorHandler:
 
         ' On failure, Word is quit without saving. On success, Word is made visible and left
         ' running for the user. In both cases the references are then released.
-        If Not PrintReport2(Front_Max) Then
+        If Not basPrintRoutines.PrintReport2(Front_Max) Then
 
             objDoc.PageSetup.Application.ActiveWindow.View.ShowFieldCodes = False
             objWord.Quit(False)

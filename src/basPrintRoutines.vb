@@ -5,6 +5,12 @@ Imports VB = Microsoft.VisualBasic
 
 
 Module basPrintRoutines
+    ''' <summary>Word's dash styles, for SetDrawLine2's intDash.</summary>
+    Public Enum eLineStyle
+        SOLID_LINE = 1
+        SHORT_DASH_LINE = 4
+        ALT_SHORT_DASH_LINE = 5
+    End Enum
     ''' <summary>
     ''' Draws the outer outline dbPoint, then each inner opening as a closed outline with every
     ''' corner cut by C. Y grows downward, so subtracting moves up. Kata of 1 gives one opening Bi
