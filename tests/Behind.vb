@@ -1,0 +1,31 @@
+Imports System.IO
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The program's state is global, so the tests run one at a time. Each begins where
+''' StartMain_Load goes on after its hardware-lock check, which always refuses here.
+''' </summary>
+Module Behind
+    Public ReadOnly Dir As String = AppDomain.CurrentDomain.BaseDirectory
+
+    ''' <summary>The steps of StartMain_Load after Hasp_Check.</summary>
+    Public Sub Start()
+        Ekijo = 1
+        SysLoadData()
+        BeginPage = 0
+        EndPage = 36
+        LastPage = EndPage
+        Numcopies = 1
+        InputDatainit()
+        For i = 0 To 4
+            Jflag(i) = 0
+        Next
+        PCFlag(0) = 0
+        PCFlag(1) = 0
+        Calcflag = 0
+        Assert.Equal(0, INI_LOAD())
+        If kata_hantei = "IB" Then P_Size.Kozo = 2
+        SelectMenu()
+    End Sub
+End Module
