@@ -153,7 +153,7 @@ Friend Class StartMain
 				CMDialog1Open.FilterIndex = 3
 				CMDialog1Save.FilterIndex = 3
 				
-				CMDialog1Open.ShowDialog()
+				If CMDialog1Open.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then GoTo ErrorHandler
 				' Copying the chosen path to the save dialog makes Save As start from the file
 				' that was opened.
 				CMDialog1Save.FileName = CMDialog1Open.FileName
@@ -170,7 +170,7 @@ Friend Class StartMain
 				CMDialog1Save.Filter = "すべてのﾌｧｲﾙ (*.*)|*.*|ﾃｷｽﾄ ﾌｧｲﾙ (*.txt)|*.txt|ﾃﾞｰﾀ ﾌｧｲﾙ (*.dat)|*.dat"
 				CMDialog1Open.FilterIndex = 3
 				CMDialog1Save.FilterIndex = 3
-				CMDialog1Save.ShowDialog()
+				If CMDialog1Save.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then GoTo ErrorHandler
 				' Copying the path back to the open dialog makes the next Open start from the
 				' saved location.
 				CMDialog1Open.FileName = CMDialog1Save.FileName

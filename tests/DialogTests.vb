@@ -1,0 +1,36 @@
+Imports System.IO
+
+Public Class DialogTests
+    ''' <summary>Clicks while a timer closes each window the click opens, as a user would.</summary>
+    Private Sub ClickClosing(ByVal item As ToolStripItem)
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For i = System.Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
+                                   If System.Windows.Forms.Application.OpenForms(i) IsNot Forms.StartMain Then System.Windows.Forms.Application.OpenForms(i).Close()
+                               Next
+                           End Sub
+        t.Start()
+        item.PerformClick()
+        t.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CancelInOpenOrSaveAsLeavesDataAndFileAlone()
+        Start()
+        Dim saved = Path.Combine(Dir, "saved.dat"), other = Path.Combine(Dir, "other.dat")
+        File.Delete(saved)
+        File.Delete(other)
+        CloseFile(saved)
+        P_Size.Hi = 1234
+        With Forms.StartMain
+            .Filename = saved
+            .CMDialog1Open.FileName = saved
+            ClickClosing(.mnuFileItem(1))
+            Assert.Equal(1234.0, P_Size.Hi)
+            Assert.Equal(saved, .Filename)
+            .CMDialog1Save.FileName = other
+            ClickClosing(.mnuFileItem(2))
+            Assert.False(File.Exists(other))
+        End With
+    End Sub
+End Class
