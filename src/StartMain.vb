@@ -48,6 +48,8 @@ Friend Class StartMain
 			' The text of the menu entry is the full file path.
 			wrk = mnuFileArray(Index).Text
 			Call OpenFile(wrk)
+			Filename = wrk
+			Me.Text = "可とうボックスカルバート耐震設計システム" & Trim(Str(My.Application.Info.Version.Major)) & "." & Trim(Str(My.Application.Info.Version.Minor)) & "." & Trim(Str(My.Application.Info.Version.Revision)) & Space(4) & Filename
 			mnuFileItem(3).Enabled = True
 		End If
 		
@@ -495,6 +497,7 @@ ErrorHandler:
         End If
         m_Item = New ToolStripMenuItem
         m_Item.Text = Filename
+        mnuFileArray.SetIndex(m_Item, Me.mnuFile.DropDownItems.Count)
         Me.mnuFile.DropDownItems.Add(m_Item)
 
     End Sub

@@ -33,4 +33,21 @@ Public Class DialogTests
             Assert.False(File.Exists(other))
         End With
     End Sub
+
+    <Fact>
+    Public Sub RecentFileEntryOpensItsFile()
+        Start()
+        Dim f = Path.Combine(Dir, "recent.dat")
+        File.Delete(f)
+        P_Size.Hi = 2000
+        With Forms.StartMain
+            .Filename = f
+            .mnuFileItem(3).PerformClick()
+            P_Size.Hi = 1
+            .mnuFile.DropDownItems(.mnuFile.DropDownItems.Count - 1).PerformClick()
+            Assert.Equal(2000.0, P_Size.Hi)
+            Assert.Equal(f, .Filename)
+            Assert.EndsWith("    " & f, .Text)
+        End With
+    End Sub
 End Class
