@@ -12,6 +12,8 @@ Friend Class Join1Dlg
     Private Sub cboKei_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboKei.SelectedIndexChanged
 
         Dim Cal As Short
+        ' Mono raises this event also when the selected item is removed, with nothing selected.
+        If cboKei.SelectedIndex < 0 Then Exit Sub
         ' Runs first so the PC_def values read below belong to the selected type and diameter.
         Call Define.PCData_set((cboPcSyu.Text), CDbl(cboKei.Text))
 
