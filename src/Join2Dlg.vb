@@ -226,11 +226,8 @@ Friend Class Join2Dlg
 				End If
 				PCXY_disp(i).D(j) = CDbl(Val(ListViewXY.Items(i).SubItems(j).Text))
 			Next 
-			' When the loop ends without a zero, j equals the subitem count; 11 means all ten X
-			' columns are filled.
-			If j = 11 Then
-				PCXY_disp(i).X_Cnt = CShort(j - 1)
-			End If
+			' When the loop ends without a zero, j equals the subitem count, one more than the X cells.
+			PCXY_disp(i).X_Cnt = CShort(j - 1)
 		Next 
 		
 		Ydisp_Cnt = CShort(Ydisp_Cnt + 1)
@@ -392,9 +389,7 @@ Err_Renamed:
 				End If
 				PCXY_disp(i).D(j) = CDbl(Val(ListViewXY.Items(i).SubItems(j).Text))
 			Next 
-			If j = 11 Then
-				PCXY_disp(i).X_Cnt = CShort(j - 1)
-			End If
+			PCXY_disp(i).X_Cnt = CShort(j - 1)
 		Next 
 		
 		Ydisp_Cnt = CShort(Ydisp_Cnt - 1)
@@ -466,9 +461,7 @@ Err_Renamed:
 				End If
 				PCXY_disp(i).D(j) = CDbl(Val(ListViewXY.Items(i).SubItems(j).Text))
 			Next 
-			If j = 11 Then
-				PCXY_disp(i).X_Cnt = CShort(j - 1)
-			End If
+			PCXY_disp(i).X_Cnt = CShort(j - 1)
 		Next 
 		
 		For i = 0 To 10

@@ -50,4 +50,26 @@ Public Class DialogTests
             Assert.EndsWith("    " & f, .Text)
         End With
     End Sub
+
+    <Fact>
+    Public Sub AddedSteelRowIsSavedWithItsXValues()
+        Start()
+        P_Size.Kata = 1 : P_Size.Bi = 2000 : P_Size.Hi = 2400 : P_Size.T1 = 300 : P_Size.T2 = 300 : P_Size.T3 = 300
+        Ydata_Cnt = 2
+        For i = 0 To 1
+            PCXY_data(i).D(0) = i * 1.9 + 0.35
+            PCXY_data(i).D(1) = 0.3
+            PCXY_data(i).D(2) = 2.3
+            PCXY_data(i).X_Cnt = 2
+        Next
+        With Forms.Join2Dlg
+            .Show()
+            .Txt_xy(0).Text = "1.0" : .Txt_xy(1).Text = "0.5" : .Txt_xy(2).Text = "1.0" : .Txt_xy(3).Text = "1.5"
+            .cmdAdd.PerformClick()
+            .cmdOK.PerformClick()
+        End With
+        Assert.Equal({1.0, 0.5, 1.0, 1.5}, PCXY_data(1).D.Take(4))
+        Assert.Equal(3S, PCXY_data(1).X_Cnt)
+        Assert.Equal(2S, PCXY_data(2).X_Cnt)
+    End Sub
 End Class
