@@ -89,8 +89,7 @@ Friend Class frmSantei
         End If
         '柱幅を基準に縮尺（px)/C_Size.Boに
         maxHigh = px / C_Size.Ho
-        ' C_Size.Ho is in metres here while P_Size.Bo is in millimetres.
-        If C_Size.Ho * 2 < P_Size.Bo Then maxHigh = px / C_Size.Bo
+        If C_Size.Ho < C_Size.Bo Then maxHigh = px / C_Size.Bo
 
         'フォントを設定するのポイントを少し大きく
         PctSantei.Font = VB6.FontChangeSize(PctSantei.Font, 10.5)
