@@ -50,6 +50,14 @@ Friend Class SYSEarth
                 SoData(i - 1).rt1 = CDbl(ListView1.Items(i - 1).SubItems(2).Text)
                 SYSEReplace = 1     '土質データファイル書き込み
             End If
+            ' rt2, D50 and FC are not shown; each row carries them in its Tag (none for an added row).
+            Dim so As SysSo = ListView1.Items(i - 1).Tag
+            If so.rt2 <> SoData(i - 1).rt2 Or so.D_50 <> SoData(i - 1).D_50 Or so.FC <> SoData(i - 1).FC Then
+                SoData(i - 1).rt2 = so.rt2
+                SoData(i - 1).D_50 = so.D_50
+                SoData(i - 1).FC = so.FC
+                SYSEReplace = 1     '土質データファイル書き込み
+            End If
 
         Next i
         Exit Function
@@ -178,6 +186,7 @@ Friend Class SYSEarth
             ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("S")
         End If
         ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Format(CDbl(Txt_sou(1).Text), "##0.00"))
+        ListView1.Items.Item(ListView1.Items.Count - 1).Tag = li.Tag
 
         ListView1.ListViewItemSorter = New ListViewItemComparer(2)
         ListView1.ListViewItemSorter = Nothing
@@ -216,6 +225,7 @@ Friend Class SYSEarth
             ListView1.Items.Add(SoData(i).Skbun)
             ListView1.Items(i).SubItems.Add(SoData(i).SC)
             ListView1.Items(i).SubItems.Add(Format(SoData(i).rt1, "##0.00"))
+            ListView1.Items(i).Tag = SoData(i)
 
         Next i
 

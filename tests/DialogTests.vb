@@ -72,4 +72,23 @@ Public Class DialogTests
         Assert.Equal(3S, PCXY_data(1).X_Cnt)
         Assert.Equal(2S, PCXY_data(2).X_Cnt)
     End Sub
+
+    <Fact>
+    Public Sub AddedSoilLeavesTheOtherSoilsHiddenValues()
+        File.Delete(Path.Combine(Dir, "jtsn_sys.fil"))
+        Start()
+        Dim before = SoData.Take(SysSo_Cnt).ToArray()
+        With Forms.SYSEarth
+            .Show()
+            .Txt_sou(0).Text = "追加土" : .Txt_sou(1).Text = "16.2"
+            .cmdAdd.PerformClick()
+            .cmdOK.PerformClick()
+        End With
+        SysLoadData()
+        Assert.Equal(before.Length + 1, SysSo_Cnt)
+        For Each s In before
+            Dim a = SoData.First(Function(x) x.Skbun = s.Skbun)
+            Assert.Equal({s.rt2, s.D_50, s.FC}, {a.rt2, a.D_50, a.FC})
+        Next
+    End Sub
 End Class
