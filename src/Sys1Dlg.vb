@@ -45,9 +45,11 @@ Friend Class Sys1Dlg
             SYS_PC_Renamed(i - 1).Spta = CDbl(ListView1.Items(i - 1).SubItems(5).Text)
             SYS_PC_Renamed(i - 1).Spea = CDbl(ListView1.Items(i - 1).SubItems(6).Text)
             ' Rows whose type contains "丸棒" carry only seven sub-items, so SubItems(7) and (8) are
-            ' never read for them. Their Kei and AP keep whatever the array already held.
+            ' never read for them. Their Kei and AP are 0, as in the defaults.
             If InStr(SYS_PC_Renamed(i - 1).PCSYU, "丸棒") <> 0 Then
                 DispMaru_cnt = DispMaru_cnt + 1
+                SYS_PC_Renamed(i - 1).Kei = 0
+                SYS_PC_Renamed(i - 1).AP = 0
             Else
                 SYS_PC_Renamed(i - 1).Kei = CDbl(ListView1.Items(i - 1).SubItems(7).Text)
                 SYS_PC_Renamed(i - 1).AP = CDbl(ListView1.Items(i - 1).SubItems(8).Text)
@@ -57,12 +59,15 @@ Friend Class Sys1Dlg
         SYSMaru_cnt = DispMaru_cnt
 
         ' The box holds Young's modulus in units of 10^5 N/mm², matching the "×10⁵" label. An
-        ' entry of 2.00 is stored as Ep = 200000. Ep exists only on row 0 of SYS_PC_Renamed.
+        ' entry of 2.00 is stored as Ep = 200000. Every row takes the same Ep.
         If CDbl(TxtS1(9).Text) <> SYS_PC_Renamed(0).Ep / 100000 Then
             SYS_PC_Renamed(0).Ep = CDbl(TxtS1(9).Text) * 100000
             'Replaceしたかを表すフラグセット
             ReplaceFlag = 1
         End If
+        For i = 1 To SYSPC_Cnt - 1
+            SYS_PC_Renamed(i).Ep = SYS_PC_Renamed(0).Ep
+        Next i
         ' Only the first DispKei_Cnt entries are compared. A shorter table is caught by the count
         ' check below.
         For i = 0 To DispKei_Cnt - 1

@@ -91,4 +91,16 @@ Public Class DialogTests
             Assert.Equal({s.rt2, s.D_50, s.FC}, {a.rt2, a.D_50, a.FC})
         Next
     End Sub
+
+    <Fact>
+    Public Sub SteelDefaultsSetWithoutEditKeepEveryRow()
+        File.Delete(Path.Combine(Dir, "jtsn_sysPC.fil"))
+        Start()
+        Dim rows = Function() SYS_PC_Renamed.Take(SYSPC_Cnt).Select(Function(r) r.PCSYU & r.Biko & "/" & r.Kei & "/" & r.AP & "/" & r.Ep).OrderBy(Function(r) r).ToArray()
+        Dim before = rows()
+        Forms.Sys1Dlg.Show()
+        Forms.Sys1Dlg.cmdOK.PerformClick()
+        SysLoadData()
+        Assert.Equal(before, rows())
+    End Sub
 End Class
