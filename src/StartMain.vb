@@ -217,6 +217,7 @@ ErrorHandler:
                     strMsg = "誠に遺憾ではありますが､"
                     strMsg = strMsg & vbCrLf _
                             & "システム概要書ファイルオープン時にエラーが発生しました。" & vbCrLf
+                    MsgBox(strMsg, MsgBoxStyle.Exclamation)
             End Select
 
         End If
@@ -242,6 +243,7 @@ ErrorHandler:
                     strMsg = "誠に遺憾ではありますが､"
                     strMsg = strMsg & vbCrLf _
                             & "システム概要書ファイルオープン時にエラーが発生しました。" & vbCrLf
+                    MsgBox(strMsg, MsgBoxStyle.Exclamation)
             End Select
 
         End If
