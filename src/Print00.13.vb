@@ -20,7 +20,7 @@ Partial Module Print00
             g = g_f.Graphics
         End If
         ' Image.FromFile throws if this bitmap is missing from template\IMG beside the executable.
-        img = Image.FromFile(My.Application.Info.DirectoryPath & "\template\" & "IMG\" & "2-2-2" & ".bmp")
+        img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\" & "IMG\" & "2-2-2" & ".bmp")
         ' Drawn at its own size at the pen position; the pen then drops by its height plus 0.8
         ' unit, rounded to Integer (height 120, unit 10 gives 128).
         g.DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
@@ -43,7 +43,7 @@ Partial Module Print00
         Else
             g = g_f.Graphics
         End If
-        img = Image.FromFile(My.Application.Info.DirectoryPath & "\template\" & "IMG\" & "2-11" & ".bmp")
+        img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\" & "IMG\" & "2-11" & ".bmp")
         g.DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
         'y座標を移動する
         CurrentY += img.Height + Define.Prt.unit * 0.8

@@ -46,7 +46,7 @@ Partial Module Print00
 
         ' Image.FromFile throws if the bitmap is missing from template\IMG under the application
         ' folder. The image is drawn at its own pixel size.
-        Dim img1 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\" & "template\IMG\" & "図－解2.4.7等価曲げ剛性の算出.bmp")
+        Dim img1 As Image = ImageFromFile(My.Application.Info.DirectoryPath & "\" & "template\IMG\" & "図－解2.4.7等価曲げ剛性の算出.bmp")
         grp.DrawImage(img1, CurrentX, CurrentY, img1.Width, img1.Height)  '寸法を元に表示
 
         ' The advance of 13 lines is fixed and does not depend on the image height. A taller
@@ -93,7 +93,7 @@ Partial Module Print00
 
         CurrentY += S2 * 1.5
 
-        Dim img11 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\" & "template\IMG\" & "Moment_siki.bmp")
+        Dim img11 As Image = ImageFromFile(My.Application.Info.DirectoryPath & "\" & "template\IMG\" & "Moment_siki.bmp")
         grp.DrawImage(img11, CurrentX, CurrentY, img11.Width, img11.Height)  '寸法を元に表示
 
         CurrentY += S2 * 3.5

@@ -57,7 +57,7 @@ Partial Module Print00
             End If
         End If
         ' FromFile throws if the template file is absent.
-        Dim pImage As Drawing.Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath + "\template\" + "IMG" + strPath) '元イメージ
+        Dim pImage As Drawing.Image = ImageFromFile(My.Application.Info.DirectoryPath + "\template\" + "IMG" + strPath) '元イメージ
 
         ' The template is drawn first and fills the page. All text printed afterwards overlays the
         ' diagram.

@@ -65,7 +65,7 @@ Partial Module Print00
                 End If
             End If
             ' Image.FromFile throws if the template file is missing, and the page is not drawn.
-            img = Image.FromFile(My.Application.Info.DirectoryPath & "\" & "template" & "\" & "IMG" & imgPath)
+            img = ImageFromFile(My.Application.Info.DirectoryPath & "\" & "template" & "\" & "IMG" & imgPath)
             ' The schematic goes down first at a fixed 800 x 1131 size, a 1:1.414 page shape, so
             ' the text drawn afterwards lands on top of it.
             .DrawImage(img, 0, 0, 800, 1131)

@@ -64,7 +64,7 @@ Partial Module Print00
 
         ' The diagram is loaded from the template folder under the application directory.
         ' Image.FromFile throws if the file is absent, which ends the page drawing.
-        imgdata = Image.FromFile(My.Application.Info.DirectoryPath + "\template\IMG\図5－1－a鋼材配置.bmp")
+        imgdata = ImageFromFile(My.Application.Info.DirectoryPath + "\template\IMG\図5－1－a鋼材配置.bmp")
         Call g.Graphics.DrawImage(imgdata, CurrentX, CurrentY, imgdata.Width, imgdata.Height)
         ' The cursor moves down by the bitmap's own height, so the caption below follows the image
         ' size.
@@ -75,7 +75,7 @@ Partial Module Print00
         Call Lprint(imgprt, "   鉛直方向のモデル", drwFont12, 1)
         CurrentX = LMARGIN + Prt.unit * 2
         CurrentY = CurrentY + hgt * 2
-        imgdata = Image.FromFile(My.Application.Info.DirectoryPath + "\template\IMG\図5－1－b鋼材配置.bmp")
+        imgdata = ImageFromFile(My.Application.Info.DirectoryPath + "\template\IMG\図5－1－b鋼材配置.bmp")
         Call g.Graphics.DrawImage(imgdata, CurrentX, CurrentY, imgdata.Width, imgdata.Height)
         CurrentY = CurrentY + imgdata.Height
 
@@ -151,7 +151,7 @@ Partial Module Print00
         CurrentY = CurrentY + hgt * 1
 
         CurrentX = LMARGIN + Prt.unit * 3
-        imgdata = Image.FromFile(My.Application.Info.DirectoryPath + "\template\IMG\図5－1鋼材配置.bmp")
+        imgdata = ImageFromFile(My.Application.Info.DirectoryPath + "\template\IMG\図5－1鋼材配置.bmp")
         Call g.Graphics.DrawImage(imgdata, CurrentX, CurrentY, imgdata.Width, imgdata.Height)
         CurrentY = CurrentY + imgdata.Height
 

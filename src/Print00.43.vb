@@ -68,7 +68,7 @@ Partial Module Print00
                     fname = "Tugite125-125.bmp"
             End Select
 
-            imgx = Image.FromFile(My.Application.Info.DirectoryPath & "\template" & "\IMG\" & fname)
+            imgx = ImageFromFile(My.Application.Info.DirectoryPath & "\template" & "\IMG\" & fname)
             .DrawImage(imgx, 80, CurrentY)
             CurrentY += imgx.Height
 

@@ -227,7 +227,7 @@ Partial Module Print00
 
             ' Image.FromFile throws if the bitmap is missing from the application folder. The
             ' image is drawn at its own pixel size at the current position.
-            gr = Image.FromFile(My.Application.Info.DirectoryPath + "\template\IMG\Print_Furo_1.bmp")
+            gr = ImageFromFile(My.Application.Info.DirectoryPath + "\template\IMG\Print_Furo_1.bmp")
             .DrawImage(gr, CurrentX, CurrentY, gr.Width, gr.Height)
 
         End With

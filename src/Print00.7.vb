@@ -80,7 +80,7 @@ Partial Module Print00
             CurrentX = FILOPEN.LMARGIN + 3 * Prt.unit
 
             ' Image.FromFile throws if the bitmap is missing from the template folder.
-            bpict = Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\5．地盤の急変部.bmp")
+            bpict = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\5．地盤の急変部.bmp")
             .DrawImage(bpict, CurrentX, CurrentY, bpict.Width, bpict.Height)
             CurrentY = CurrentY + bpict.Height + th * 1
 

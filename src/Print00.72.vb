@@ -55,7 +55,7 @@ Partial Module Print00
 
             ' FromFile reads from the template folder under the application directory and throws
             ' if the bitmap is not there.
-            img = Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\13．屈曲部01.bmp")
+            img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\13．屈曲部01.bmp")
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
             CurrentY = CurrentY + img.Height + SizeHeight * 1
             Lprint(imgprt, "平面屈曲部", drwFont12, 4)
@@ -63,7 +63,7 @@ Partial Module Print00
             ' The second diagram starts at the first one's top, so the two sit side by side.
             CurrentY = py
             CurrentX = CurrentX + img.Width + SizeWidth * 3
-            img = Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\13．屈曲部02.bmp")
+            img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\13．屈曲部02.bmp")
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
             CurrentY = CurrentY + img.Height + SizeHeight * 1
             Lprint(imgprt, "平面屈曲部", drwFont12, 12)
@@ -72,7 +72,7 @@ Partial Module Print00
             ' The third diagram's height follows from the second diagram and its caption, not the
             ' first.
             CurrentY = CurrentY + SizeHeight * 2
-            img = Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\13．屈曲部03.bmp")
+            img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\13．屈曲部03.bmp")
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
             CurrentY = CurrentY + img.Height + SizeHeight * 1
             Lprint(imgprt, "鉛直屈曲部", drwFont12, 4)

@@ -64,7 +64,7 @@ Partial Module Print00
 
             ' FromFile throws if the bitmap is missing from the template folder next to the
             ' executable.
-            imag = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\15－2 管路に平行に流動化が生じる場合.bmp")
+            imag = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\15－2 管路に平行に流動化が生じる場合.bmp")
 
             ' The diagram is drawn at its own pixel size, and nothing below uses imag.Height for
             ' layout.

@@ -51,7 +51,7 @@ Partial Module Print00
         CurrentY = CurrentY + (Tate * 2)
 
         ' Image.FromFile throws if the template bitmap is not in the install folder.
-        PGazou = Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\15－3 管路に直角に流動化が生じる場合.bmp")
+        PGazou = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\15－3 管路に直角に流動化が生じる場合.bmp")
         img.DrawImage(PGazou, CurrentX, CurrentY, PGazou.Width, PGazou.Height)
 
 
@@ -151,7 +151,7 @@ Partial Module Print00
         gap = CurrentX
 
 
-        PGazou = Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\14－1 構造物との取付部.bmp")
+        PGazou = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\14－1 構造物との取付部.bmp")
         img.DrawImage(PGazou, CurrentX, CurrentY, PGazou.Width, PGazou.Height)
         CurrentY = CurrentY + (PGazou.Height) + (Tate * 1)
 

@@ -57,7 +57,7 @@ Partial Module Print00
             yyy = CurrentX
             ' The figure path is relative to the executable folder, and FromFile throws if the
             ' bitmap is missing. The image is drawn at its pixel size.
-            img = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\14－2 マンホールとカルバート接続部での変位状況.bmp")
+            img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\14－2 マンホールとカルバート接続部での変位状況.bmp")
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
             CurrentY = CurrentY + img.Height + Msg_H * 1
 

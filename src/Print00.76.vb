@@ -163,7 +163,7 @@ Partial Module Print00
             CurrentY = CurrentY + cty3 * 2.0#
             ' Image.FromFile raises an exception if the template file is missing, and the page
             ' stops here.
-            drwImage = Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\継手変位係数.wmf")
+            drwImage = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\継手変位係数.wmf")
             ' 800 × 1131 keeps the A4 proportion: 800 / 1131 ≈ 0.707 ≈ 210 / 297.
             .DrawImage(drwImage, 0, 30, 800, 1131)
             If Pagefmt = 0 Then
@@ -217,7 +217,7 @@ Partial Module Print00
             ctx3 = myFontSizef.Width
             cty3 = myFontSizef.Height
             CurrentY = CurrentY + cty3 * 2.0#
-            drwImage = Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\低減係数.WMF")
+            drwImage = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\低減係数.WMF")
             .DrawImage(drwImage, 0, 0, 800, 1131)
             If Pagefmt = 0 Then
                 CurrentY = FILOPEN.TMARGIN + cty3 * 2.0#

@@ -77,7 +77,7 @@ Partial Module Print00
 
             ' The figure is read from template\IMG under the application folder. Image.FromFile
             ' throws if the file is missing.
-            img = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\" & "継ぎ手構造管路の管軸方向への挙動1.bmp")
+            img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\" & "継ぎ手構造管路の管軸方向への挙動1.bmp")
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
 
             ' Moving down by the image height plus one line puts the caption below the figure.
@@ -96,7 +96,7 @@ Partial Module Print00
             Lprint(imgprt, "＜ケース２＞　落差状に沈下する（地盤変化部：ボーリング間）", drwFont12, 2)
             CurrentY = CurrentY + h * 1.8
 
-            img = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\template\IMG\" & "液状化地盤の対処_CASE2-1.gif")
+            img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\" & "液状化地盤の対処_CASE2-1.gif")
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
 
             CurrentY = CurrentY + img.Height + h * 1

@@ -118,6 +118,10 @@ Partial Module Print00
         CprintEndX = ReX
 
     End Sub
+    ' 図の読込み: the callers build the path with "\", which Mono does not map for Image.FromFile.
+    Public Function ImageFromFile(ByVal path As String) As Image
+        Return Image.FromFile(path.Replace("\"c, IO.Path.DirectorySeparatorChar))
+    End Function
 
     Public Sub LLine(ByVal imgPrt As String, _
                       ByRef msg As String, _
