@@ -54,10 +54,8 @@ Partial Module Print00
                     ' print body page 1. Example with no optional flags: calls 1 and 2 print the
                     ' title and contents, and call 3 prints body page 1.
                     currentPage = 1
-                    pvMokuji = True
-                Else
-                    currentPage = 1
                 End If
+                pvMokuji = True
             End If
         End If
 
@@ -683,7 +681,7 @@ NextPage:
         currentPage = currentPage + 1
         ' This runs after every page, including the GoTo paths, so it can end the job even when a
         ' page has just set HasMorePages to True.
-        If (currentPage + BeginPage) > LastPage Then
+        If currentPage > LastPage Then
             g_p.HasMorePages = False
         End If
         Exit Sub

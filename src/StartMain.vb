@@ -500,7 +500,8 @@ ErrorHandler:
     End Sub
     Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
 
-        currentPage = 1
+        ' A page range starts at its first page; page 0 is the title and contents.
+        currentPage = Math.Max(BeginPage, 1)
 
         printFont = New Font("ＭＳ 明朝", 72, _
             FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
@@ -529,9 +530,6 @@ ErrorHandler:
         linePen.Dispose()
         crossBrush.Dispose()
 
-        ' After each print run the page range goes back to the defaults of 0 through EndPage.
-        BeginPage = 0
-        LastPage = EndPage
         Cursor.Current = Cursors.Default
     End Sub
 End Class
