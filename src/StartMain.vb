@@ -320,6 +320,7 @@ ErrorHandler:
 
                 If CMDialog1Print.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Numcopies = CMDialog1Print.PrinterSettings.Copies
+                    PrintDocument1.PrinterSettings.PrinterName = CMDialog1Print.PrinterSettings.PrinterName
                     BeginPage = CMDialog1Print.PrinterSettings.MinimumPage
                     LastPage = CMDialog1Print.PrinterSettings.MaximumPage
                     If CMDialog1Print.PrinterSettings.PrintRange = PrintRange.SomePages Then
