@@ -242,8 +242,8 @@ Partial Module Print00
         End With
     End Sub
     ''' <summary>
-    ''' Only page format 0 gets a header. CurrentX and CurrentY are left below the page number for
-    ''' the body text.
+    ''' Only page format 0 gets a header. CurrentX and CurrentY start the body at the top of the
+    ''' page, below the page number in format 0.
     ''' </summary>
     Sub MkHeader(ByRef imgprt As String)
         Dim ttt As Object
@@ -256,9 +256,9 @@ Partial Module Print00
         End If
         With ttt.Graphics
             myFontSizef = .MeasureString("あ", drwFont12)
+            CurrentY = FILOPEN.TMARGIN + myFontSizef.Height * 2
+            CurrentX = FILOPEN.LMARGIN + Prt.unit * 1.0#
             If Pagefmt = 0 Then
-                CurrentY = FILOPEN.TMARGIN + myFontSizef.Height * 2
-                CurrentX = FILOPEN.LMARGIN + Prt.unit * 1.0#
                 If LevelFlag = 2 And PageCount >= 6 And S_data.SvChack = 1 Then
                     Lprint(imgprt, "Page ：" & Str(PageCount - 1), drwFont9, 16.0#)
                 Else
