@@ -815,9 +815,9 @@ Module Define
                 If Ekijo = 1 Then
 
                     If LiquidFlag = 1 Then
-                        EndPage = EndPage + 6
+                        EndPage = EndPage + 7
                         If Jisin_Renamed(0).liquid_h > 0 Or Jisin_Renamed(1).liquid_h > 0 Then
-                            EndPage = EndPage + 4
+                            EndPage = EndPage + 3
                             ' ADD 2012/9/5
                             If Liquidlist(0) = 1 And Liquidlist(1) = 1 Then
                                 EndPage = EndPage + 2
