@@ -144,6 +144,8 @@ Partial Module Print00
                 End If
 
             Else
+                ' As in the preview, page 6 is left out when Sv is given (SvChack 1) at level 2.
+                If LevelFlag = 2 And currentPage = 6 And S_data.SvChack = 1 Then currentPage = 7
                 If currentPage >= BeginPage And currentPage <= LastPage Then
                     Dim KozoCounter As Short
                     Dim PageSave As Short
@@ -405,8 +407,6 @@ Partial Module Print00
                             Case 5
                                 Print_3P("Printer")
                             Case 6
-                                ' When SvChack is not 0 this page carries only the header, keeping
-                                ' the later numbering fixed.
                                 If S_data.SvChack = 0 Then Print_4P_2("Printer")  ''５ .4
                             Case 7
                                 Print_4P_3("Printer")
