@@ -6,8 +6,6 @@ Imports Microsoft.VisualBasic.Compatibility
 Friend Class Prtimage
     Inherits System.Windows.Forms.Form
 
-    Dim LMARGIN_SV As Double
-    Dim TMARGIN_SV As Double
     Dim CharY As Double
     Dim CharX As Double
     Dim DispCount As Short
@@ -909,12 +907,6 @@ Friend Class Prtimage
         Ekijo = 1 '0=個別処理を行う(通常) 1=個別処理を行わない(電話相談で使用)
         DispCount = 0
         PageFlag = 1
-        ' The shared margins are set to 10 for the preview. The saved values are put back in
-        ' mnuCLOSE_Click, and the form has no control box, so CLOSE is the menu way out.
-        LMARGIN_SV = FILOPEN.LMARGIN
-        TMARGIN_SV = FILOPEN.TMARGIN
-        FILOPEN.LMARGIN = 10
-        FILOPEN.TMARGIN = 10
         Call PictureStyle()
         mnuPage(0).Enabled = True
         mnuPage(1).Enabled = True
@@ -933,8 +925,6 @@ Friend Class Prtimage
     End Sub
 
     Public Sub mnuCLOSE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCLOSE.Click
-        FILOPEN.LMARGIN = LMARGIN_SV
-        FILOPEN.TMARGIN = TMARGIN_SV
         Me.Close()
     End Sub
 
