@@ -342,7 +342,7 @@ Friend Class Prtimage
                             Print_11P("form", 0)
                         End If
 
-                    Case 12 + P_Size.Kata
+                    Case 14 + P_Size.Kata
                         '9.2 押し抜きせん断の検討
                         Print_11P("form", 0)
 
