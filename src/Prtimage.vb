@@ -998,8 +998,9 @@ Friend Class Prtimage
             mnuPage(0).Enabled = True
             mnuPage(1).Enabled = False
         Else
-            ' The menu state follows PageCount, not the typed text. DispCount is only ever set to
-            ' 0.
+            ' A typed number goes to that page. When mnuPage_Click steps over page 6, the box shows
+            ' one less than PageCount from there on. DispCount is only ever set to 0.
+            If Val(TxtPage.Text) <> PageCount Then PageCount = Math.Min(EndPage, Val(TxtPage.Text) + If(LevelFlag = 2 And Val(TxtPage.Text) >= 6 And S_data.SvChack = 1, 1, 0))
             If PageCount + DispCount = StartPage Then
                 mnuPage(0).Enabled = False
                 mnuPage(1).Enabled = True
