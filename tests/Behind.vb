@@ -9,8 +9,20 @@ Imports System.IO
 Module Behind
     Public ReadOnly Dir As String = AppDomain.CurrentDomain.BaseDirectory
 
-    ''' <summary>The steps of StartMain_Load after Hasp_Check.</summary>
+    ''' <summary>The program's default form instances.</summary>
+    Public ReadOnly Property Forms As 可とう拡販用.My.MyProject.MyForms
+        Get
+            Return 可とう拡販用.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The steps of StartMain_Load after Hasp_Check, as on a first start: the defaults files
+    ''' are written anew.
+    ''' </summary>
     Public Sub Start()
+        File.Delete(Path.Combine(Dir, "jtsn_sys.fil"))
+        File.Delete(Path.Combine(Dir, "jtsn_sysPC.fil"))
         Ekijo = 1
         SysLoadData()
         BeginPage = 0

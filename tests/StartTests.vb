@@ -8,8 +8,6 @@ Public Class StartTests
 
     <Fact>
     Public Sub FirstStartWritesTheDefaultsAndTheNextReadsThem()
-        File.Delete(Path.Combine(Dir, "jtsn_sys.fil"))
-        File.Delete(Path.Combine(Dir, "jtsn_sysPC.fil"))
         Start()
         Assert.Equal("KATOU", kata_hantei)
         Assert.True(File.Exists(Path.Combine(Dir, "jtsn_sysPC.fil")))
