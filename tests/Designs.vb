@@ -27,8 +27,14 @@ Module Designs
     ''' </summary>
     Public Sub EnterDesign(Optional ByVal level As Short = 1, Optional ByVal liquid As Boolean = False,
                            Optional ByVal cells As Short = 1, Optional ByVal line As String = "KATOU")
-        File.WriteAllText(Path.Combine(Dir, "KatouBox.ini"), "KatouBox" & vbCrLf & line & vbCrLf)
-        Start()
+        Dim ini As String = Path.Combine(Dir, "KatouBox.ini")
+        Dim shipped As String = File.ReadAllText(ini)
+        File.WriteAllText(ini, "KatouBox" & vbCrLf & line & vbCrLf)
+        Try
+            Start()
+        Finally
+            File.WriteAllText(ini, shipped)
+        End Try
         Dim ib As Boolean = (line = "IB")
         Dim j0 = Forms.joken0DLg
         Confirm(j0, Sub()
