@@ -21,8 +21,9 @@ Public Class SysKeiTests
         Forms.Sys1Dlg.cmdOK.PerformClick()
         Assert.Equal(10, listed)
 
+        ' The next start reads the defaults back.
         SysKei_Cnt = 0
-        Start()
+        SysLoadData()
         Forms.Join1Dlg.Show()
         Forms.Join1Dlg.cboPcSyu.SelectedIndex = Forms.Join1Dlg.cboPcSyu.FindString("丸棒")
         Assert.True(Forms.Join1Dlg.cboKei.Items.Contains("14.5"))
