@@ -22,11 +22,12 @@ Module Designs
     End Sub
 
     ''' <summary>
-    ''' Level 1 or 2, liquefaction on or off, one or two cells, and the product line of
-    ''' KatouBox.ini (KATOU or IB).
+    ''' Level 1 or 2, liquefaction on or off, one or two cells, the product line of
+    ''' KatouBox.ini (KATOU or IB), and the N value of the sand that may liquefy.
     ''' </summary>
     Public Sub EnterDesign(Optional ByVal level As Short = 1, Optional ByVal liquid As Boolean = False,
-                           Optional ByVal cells As Short = 1, Optional ByVal line As String = "KATOU")
+                           Optional ByVal cells As Short = 1, Optional ByVal line As String = "KATOU",
+                           Optional ByVal sandN As Integer = 4)
         Dim ini As String = Path.Combine(Dir, "KatouBox.ini")
         Dim shipped As String = File.ReadAllText(ini)
         File.WriteAllText(ini, "KatouBox" & vbCrLf & line & vbCrLf)
@@ -59,7 +60,7 @@ Module Designs
                                   soil.txt層区分(i).Text = If(i = 0, "細砂", "砂礫")
                                   soil.txt記号(i).Text = "S"
                                   soil.txt層厚(i).Text = If(i = 0, "6.00", "4.00")
-                                  soil.txtN値(i).Text = If(i = 0, "4", "30")
+                                  soil.txtN値(i).Text = If(i = 0, CStr(sandN), "30")
                                   soil.txtγ1(i).Text = "18.0"
                                   soil.txtγ2(i).Text = "19.0"
                                   soil.txtγ3(i).Text = "9.0"

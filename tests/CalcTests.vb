@@ -1,0 +1,39 @@
+Public Class CalcTests
+    ''' <summary>計算実行 for the IB line: pull-out amounts and bend angles, index 1 only at level 2.</summary>
+    <Theory>
+    <InlineData(1)>
+    <InlineData(2)>
+    Public Sub IBCalculationGivesPullOutAndBendAngles(ByVal level As Short)
+        EnterDesign(level, line:="IB")
+        For i = 0 To 1
+            Dim k As Double = If(i < level, 1, 0)
+            Dim εh As Double = PAI / T_data.L_dash * T_data.Uh(i)
+            Dim εv As Double = PAI / T_data.L_dash * T_data.Uv(i)
+            Assert.Equal(k * εh, Inro.εgdh(i), 12)
+            Assert.Equal(k * εv, Inro.εgdv(i), 12)
+            Assert.Equal(k * εh * C_Size.L * 1000, Inro.δh(i), 9)
+            Assert.Equal(k * εv * C_Size.L * 1000, Inro.δv(i), 9)
+            Assert.Equal(k * (2 * PAI / S_data.Ts) ^ 2 * T_data.Uh(i) / S_data.Vds ^ 2 * C_Size.L, Inro.θh_rad(i), 12)
+            Assert.Equal(k * (2 * PAI / S_data.Ts) ^ 2 * T_data.Uv(i) / S_data.Vds ^ 2 * C_Size.L, Inro.θv_rad(i), 12)
+        Next
+        Assert.True(Inro.δh(level - 1) > 0)
+        Assert.Equal(15.0, Inro.δa(0))
+    End Sub
+
+    ''' <summary>
+    ''' Level 2 with liquefaction: the level-1 pull-out check follows level 1's liquefied depth,
+    ''' not level 2's.
+    ''' </summary>
+    <Fact>
+    Public Sub LevelOnePullOutCheckFollowsLevelOneLiquefaction()
+        EnterDesign(2, True, sandN:=8)
+        Assert.Equal(0.0, Jisin_Renamed(0).liquid_h)
+        Assert.True(Jisin_Renamed(1).δsmaxa(0) > 0)
+        Assert.Equal(0.0, Jisin_Renamed(0).δsmaxa(0))
+
+        EnterDesign(2, True, sandN:=4)
+        Assert.True(Jisin_Renamed(0).liquid_h > 0)
+        Assert.True(Jisin_Renamed(0).δsmaxa(0) > 0)
+        Assert.True(Jisin_Renamed(0).δsmax(0) > 0)
+    End Sub
+End Class
