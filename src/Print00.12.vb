@@ -164,7 +164,10 @@ Partial Module Print00
                     ' This advances CurrentX by the measured width of the entry so that "Ｇ"
                     ' follows the text directly.
                     CurrentX = CurrentX + sz.Width
-                    .DrawString("Ｇ　", drwFont9, Brushes.Black, CurrentX, CurrentY)
+                    b = "Ｇ　"
+                    CurrentY = CurrentY + Prt.unit * 0.1
+                    .DrawString(b, drwFont9, Brushes.Black, CurrentX, CurrentY)
+                    CurrentY = CurrentY - Prt.unit * 0.1
                     LLine(imgPrt, b, drwFont11)
                     b = "  " : Lprint(imgPrt, b, drwFont11, 17.7)
                     CurrentY = CurrentY + Prt.unit * 0.6
