@@ -95,7 +95,7 @@ Public Class PrintTests
         t.Page(1).Checked = True
         t.cmdOK.PerformClick()
         Assert.Equal(1, Pagefmt)
-        Preview(2)
+        Preview(2) ' leaves CurrentY at the foot of the page
         Assert.True(Preview(3) > 0)
         Assert.Equal({3}, PrintJob(3, 3))
     End Sub
