@@ -54,10 +54,8 @@ Partial Module Print00
                     ' print body page 1. Example with no optional flags: calls 1 and 2 print the
                     ' title and contents, and call 3 prints body page 1.
                     currentPage = 1
-                    pvMokuji = True
-                Else
-                    currentPage = 1
                 End If
+                pvMokuji = True
             End If
         End If
 
@@ -146,6 +144,8 @@ Partial Module Print00
                 End If
 
             Else
+                ' As in the preview, page 6 is left out when Sv is given (SvChack 1) at level 2.
+                If LevelFlag = 2 And currentPage = 6 And S_data.SvChack = 1 Then currentPage = 7
                 If currentPage >= BeginPage And currentPage <= LastPage Then
                     Dim KozoCounter As Short
                     Dim PageSave As Short
@@ -407,8 +407,6 @@ Partial Module Print00
                             Case 5
                                 Print_3P("Printer")
                             Case 6
-                                ' When SvChack is not 0 this page carries only the header, keeping
-                                ' the later numbering fixed.
                                 If S_data.SvChack = 0 Then Print_4P_2("Printer")  ''５ .4
                             Case 7
                                 Print_4P_3("Printer")
@@ -683,7 +681,7 @@ NextPage:
         currentPage = currentPage + 1
         ' This runs after every page, including the GoTo paths, so it can end the job even when a
         ' page has just set HasMorePages to True.
-        If (currentPage + BeginPage) > LastPage Then
+        If currentPage > LastPage Then
             g_p.HasMorePages = False
         End If
         Exit Sub

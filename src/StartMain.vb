@@ -324,6 +324,7 @@ ErrorHandler:
 
                 If CMDialog1Print.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Numcopies = CMDialog1Print.PrinterSettings.Copies
+                    PrintDocument1.PrinterSettings.PrinterName = CMDialog1Print.PrinterSettings.PrinterName
                     BeginPage = CMDialog1Print.PrinterSettings.MinimumPage
                     LastPage = CMDialog1Print.PrinterSettings.MaximumPage
                     If CMDialog1Print.PrinterSettings.PrintRange = PrintRange.SomePages Then
@@ -505,7 +506,8 @@ ErrorHandler:
     End Sub
     Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
 
-        currentPage = 1
+        ' A page range starts at its first page; page 0 is the title and contents.
+        currentPage = Math.Max(BeginPage, 1)
 
         printFont = New Font("ＭＳ 明朝", 72, _
             FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
@@ -534,9 +536,6 @@ ErrorHandler:
         linePen.Dispose()
         crossBrush.Dispose()
 
-        ' After each print run the page range goes back to the defaults of 0 through EndPage.
-        BeginPage = 0
-        LastPage = EndPage
         Cursor.Current = Cursors.Default
     End Sub
 End Class
