@@ -10,8 +10,11 @@ Public Class DialogTests
                                Next
                            End Sub
         t.Start()
-        item.PerformClick()
-        t.Dispose()
+        Try
+            item.PerformClick()
+        Finally
+            t.Dispose()
+        End Try
     End Sub
 
     <Fact>
@@ -75,7 +78,6 @@ Public Class DialogTests
 
     <Fact>
     Public Sub AddedSoilLeavesTheOtherSoilsHiddenValues()
-        File.Delete(Path.Combine(Dir, "jtsn_sys.fil"))
         Start()
         Dim before = SoData.Take(SysSo_Cnt).ToArray()
         With Forms.SYSEarth
@@ -94,7 +96,6 @@ Public Class DialogTests
 
     <Fact>
     Public Sub SteelDefaultsSetWithoutEditKeepEveryRow()
-        File.Delete(Path.Combine(Dir, "jtsn_sysPC.fil"))
         Start()
         Dim rows = Function() SYS_PC_Renamed.Take(SYSPC_Cnt).Select(Function(r) r.PCSYU & r.Biko & "/" & r.Kei & "/" & r.AP & "/" & r.Ep).OrderBy(Function(r) r).ToArray()
         Dim before = rows()

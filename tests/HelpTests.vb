@@ -17,18 +17,18 @@ Public Class HelpTests
                                Next
                            End Sub
         t.Start()
-        Forms.StartMain.mnuHelpSystemSummaryDocument.PerformClick()
-        For i = 1 To 50
-            If File.Exists(log) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.Equal(pdf, File.ReadAllText(log).Trim())
-        Assert.Empty(shown)
-        File.Move(pdf, pdf & ".x")
         Try
-            Forms.StartMain.mnuHelpSystemSummaryDocument.PerformClick()
+            Forms.StartMain.mnuHelpSystemSummaryDocument_Click(Nothing, EventArgs.Empty)
+            For i = 1 To 50
+                If File.Exists(log) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal(pdf, File.ReadAllText(log).Trim())
+            Assert.Empty(shown)
+            File.Move(pdf, pdf & ".x")
+            Forms.StartMain.mnuHelpSystemSummaryDocument_Click(Nothing, EventArgs.Empty)
         Finally
-            File.Move(pdf & ".x", pdf)
+            If File.Exists(pdf & ".x") Then File.Move(pdf & ".x", pdf)
             t.Dispose()
         End Try
         Assert.Equal({"MessageBoxForm"}, shown)
