@@ -20,9 +20,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         Public Event TextChanged As EventHandler
         Public Event CheckedChanged As EventHandler
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)
         End Sub
@@ -69,8 +66,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class TextBoxArray
         Inherits BaseControlArray(Of TextBox)
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -78,8 +73,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class LabelArray
         Inherits BaseControlArray(Of Label)
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -87,8 +80,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class RadioButtonArray
         Inherits BaseControlArray(Of RadioButton)
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -96,8 +87,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class CheckBoxArray
         Inherits BaseControlArray(Of CheckBox)
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -105,8 +94,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class GroupBoxArray
         Inherits BaseControlArray(Of GroupBox)
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -114,8 +101,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class PanelArray
         Inherits BaseControlArray(Of Panel)
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -123,8 +108,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class ButtonArray
         Inherits BaseControlArray(Of Button)
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -132,8 +115,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class ToolStripMenuItemArray
         Inherits BaseControlArray(Of ToolStripMenuItem)
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
