@@ -28,7 +28,7 @@ Partial Module Print00
 
         ms = Nothing
 
-        If flag = 0 Then
+        If flag = 0 Or flag = 3 Then
             p_kai = 0
         Else
             p_kai = 1
@@ -37,10 +37,10 @@ Partial Module Print00
 		'最大杭数を求める
         i = 0
 		For Pc = 0 To SpS(p_kai).Pc_Cnt - 1
-            ' Strands are counted only when deeper than Kai, measured from the top, or from the
-            ' bottom (Ho − D) when flag is 1. The count i sets the rows: concrete, i steel rows,
-            ' totals.
-            If (flag <> 1 And SpS(p_kai).D(Pc) > SpS(flag).Kai) Or (flag = 1 And (C_Size.Ho - SpS(p_kai).D(Pc)) > SpS(flag).Kai) Then
+            ' Strands are counted only when deeper than Kai, measured from the top, from the
+            ' bottom (Ho − D) when flag is 1, or from the other side (Bo − D) when flag is 3. The
+            ' count i sets the rows: concrete, i steel rows, totals.
+            If (flag <> 1 And flag <> 3 And SpS(p_kai).D(Pc) > SpS(flag).Kai) Or (flag = 1 And (C_Size.Ho - SpS(p_kai).D(Pc)) > SpS(flag).Kai) Or (flag = 3 And (C_Size.Bo - SpS(p_kai).D(Pc)) > SpS(flag).Kai) Then
                 i = i + 1
             End If
         Next Pc

@@ -306,8 +306,8 @@ Partial Module basPrintPC
             SetTextToBookmark("S0502_Xhr08", FormatNumber(SpS(3).Kai, "#,##0.0000"))
             knt = 0
             cnt(0) = 0
-            While SpS(1).Pc_Cnt > knt
-                If SpS(1).D(knt) > SpS(3).Kai Then
+            While SpS(0).Pc_Cnt > knt
+                If C_Size.Bo - SpS(0).D(knt) > SpS(3).Kai Then
                     cnt(0) = cnt(0) + 1
                 End If
                 knt = knt + 1

@@ -235,7 +235,7 @@ Module basPrintRoutines
                 p_txtstyleL.Top = a_arrUdtRectPos(0).Y + sngc * a_sngLengthUnit + (C_data(i).h * a_sngLengthUnit - 18) / 2
                 p_txtstyleL.Width = 40
                 p_txtstyleL.Height = 18
-                vnItem.Add(basPrintRoutines.SetTextBox(a_strBookmark, p_txtstyleL, FormatNumber(C_Size.Hi, "#,##0.000"), "Left"))
+                vnItem.Add(basPrintRoutines.SetTextBox(a_strBookmark, p_txtstyleL, FormatNumber(C_data(i).h, "#,##0.000"), "Left"))
 
                 '深さ
                 p_txtstyleL.Left = a_arrUdtRectPos(0).X + 40 + 5 + 2.5
@@ -1439,7 +1439,7 @@ Module basPrintRoutines
 
         ' Values within ±9,999,999 use a_strFormat; larger ones switch to scientific form with six
         ' decimals. Example: 1234.5678 with "#,##0.000" gives 1,234.568.
-        FormatNumber = Format(dblTmp, IIf(dblTmp >= -9999999 And dblTmp <= 9999999, a_strFormat, "0.000000E+"))
+        FormatNumber = Format(dblTmp, IIf(dblTmp >= -9999999 And dblTmp <= 9999999, a_strFormat, "0.000000E+00"))
 
     End Function
 

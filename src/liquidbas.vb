@@ -103,6 +103,7 @@ Module liquidbas
         For i = 0 To So_cnt
             For k = 0 To 1
                 C_data(i).FL(k) = -1
+                C_data(i).Jiquid(k) = 0
             Next
         Next
         Jisin_Renamed(0).liquid_h = 0

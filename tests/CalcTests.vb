@@ -36,4 +36,23 @@ Public Class CalcTests
         Assert.True(Jisin_Renamed(0).δsmaxa(0) > 0)
         Assert.True(Jisin_Renamed(0).δsmax(0) > 0)
     End Sub
+
+    ''' <summary>
+    ''' 計算実行 again after 土質柱状図 lowers, then raises, the gravel's N value: with both layers
+    ''' liquefied the settlement grows, and once the gravel holds again it is that of the start.
+    ''' </summary>
+    <Fact>
+    Public Sub RecalculationAfterRaisedNValueDropsTheLayerNoLongerLiquefied()
+        EnterDesign(2, True, sandN:=4)
+        Dim fresh = Jisin_Renamed(1).δsmax(0)
+        For Each n In {"4", "30"}
+            Dim soil = Forms.土質柱状図液状化
+            soil.Show()
+            soil.txtN値(1).Text = n
+            soil.cmdOK.PerformClick()
+            Calculate()
+            If n = "4" Then Assert.True(Jisin_Renamed(1).δsmax(0) > fresh)
+        Next
+        Assert.Equal(fresh, Jisin_Renamed(1).δsmax(0))
+    End Sub
 End Class

@@ -13,23 +13,38 @@ Public Class PrintTests
         Return t.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance)
     End Function
 
-    ''' <summary>Dark samples between the page-number line and the middle of the page.</summary>
+    ''' <summary>Dark samples on the page.</summary>
     Private Shared Function Ink(ByVal b As Bitmap) As Integer
-        Dim d = b.LockBits(New Rectangle(0, 100, b.Width, b.Height \ 2 - 100), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
+        Dim d = b.LockBits(New Rectangle(0, 0, b.Width, b.Height), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
         Dim px(d.Stride * d.Height - 1) As Byte
         Marshal.Copy(d.Scan0, px, 0, px.Length)
         b.UnlockBits(d)
         Return px.Count(Function(v) v < 128)
     End Function
 
-    ''' <summary>Paints preview page p as PicHead's Paint does and returns its ink.</summary>
+    ''' <summary>
+    ''' The ink of page PageCount beyond its page-number line: b's ink less that of MkHeader alone
+    ''' on a blank sheet of b's size, whichever fonts the machine has.
+    ''' </summary>
+    Private Shared Function Body(ByVal b As Bitmap, ByVal imgprt As String) As Integer
+        If PageCount <= 0 Then Return Ink(b)
+        Using h As New Bitmap(b.Width, b.Height), g = Graphics.FromImage(h)
+            g.Clear(Color.White)
+            Dim r As New Rectangle(0, 0, b.Width, b.Height)
+            If imgprt = "Printer" Then g_p = New PrintPageEventArgs(g, r, r, Nothing) Else g_f = New PaintEventArgs(g, r)
+            MkHeader(imgprt)
+            Return Ink(b) - Ink(h)
+        End Using
+    End Function
+
+    ''' <summary>Paints preview page p as PicHead's Paint does and returns its body's ink.</summary>
     Private Shared Function Preview(ByVal p As Short) As Integer
         Dim f = Forms.Prtimage
         PageCount = p
         Using b As New Bitmap(793, 1122), g = Graphics.FromImage(b)
             g.Clear(Color.White)
             Handler(GetType(Prtimage), "PicHead_Paint").Invoke(f, {f.PicHead, New PaintEventArgs(g, New Rectangle(0, 0, 793, 1122))})
-            Return Ink(b)
+            Return Body(b, "form")
         End Using
     End Function
 
@@ -49,7 +64,7 @@ Public Class PrintTests
                 e = New PrintPageEventArgs(g, New Rectangle(0, 0, 827, 1169), New Rectangle(0, 0, 827, 1169), Nothing)
                 PageCount = 0
                 Handler(GetType(StartMain), "PrintDocument1_PrintPage").Invoke(m, {m.PrintDocument1, e})
-                Assert.True(Ink(b) > 0, "sheet " & pages.Count + 1 & " is blank")
+                Assert.True(Body(b, "Printer") > 0, "sheet " & pages.Count + 1 & " is blank")
                 pages.Add(PageCount)
             End Using
         Loop While e.HasMorePages
