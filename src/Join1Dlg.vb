@@ -421,7 +421,11 @@ MsgBoxDisp:
 
         If InStr(cboPcSyu.Text, "丸棒") <> 0 Then _
             ZaiKind = 0 Else ZaiKind = 1
-
+        ' No effective stress is derived while the span or the initial stress is zero.
+        If Val(txtLp.Text) <> 0 And Val(txtSpi(0).Text) <> 0 Then
+            TxtSpe(0).Text = DataFcvt(txtSpi(0).Text * Math.Exp(-(PC_def.μ * α + PC_def.λ(ZaiKind) * Val(txtLp.Text))) * PC_def.Eta, 0, 5)
+            TxtSpe(1).Text = DataFcvt((TxtSpe(0).Text) * PC_def.AP / 1000, 2, 5)
+        End If
     End Sub
 
     Private Sub txtLp_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLp.Enter
@@ -438,20 +442,8 @@ MsgBoxDisp:
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
-        Dim ZaiKind As Short
-
         If KeyCode = 13 Or KeyCode = 108 Then
-            If Val(txtLp.Text) <> 0 Then
-
-                If InStr(cboPcSyu.Text, "丸棒") <> 0 Then _
-                    ZaiKind = 0 Else ZaiKind = 1
-                ' No effective stress is derived while the initial stress is zero.
-                If 0 = Val(txtSpi(0).Text) Then
-                Else
-                    TxtSpe(0).Text = DataFcvt(txtSpi(0).Text * Math.Exp(-(PC_def.μ * α + PC_def.λ(ZaiKind) * Val(txtLp.Text))) * PC_def.Eta, 0, 5)
-                    TxtSpe(1).Text = DataFcvt((TxtSpe(0).Text) * PC_def.AP / 1000, 2, 5)
-                End If
-            End If
+            txtLp_TextChanged(txtLp, EventArgs.Empty)
             Me.TxtB_s.Focus()
 
         End If

@@ -302,7 +302,7 @@ Partial Friend Class Joken2Dlg
 			End If
 		ElseIf Index = 5 Or Index = 12 Then 
 			
-			If P_Size.Kata = 1 Then
+			If Opt_ren(0).Checked Then
 				' Outer width with one inner width and two equal side walls, e.g. 2000 + 2 × 300 =
 				' 2600.
 				B1 = CInt(Val(TxtSize(0).Text) + Val(TxtSize(6).Text) * 2)

@@ -150,9 +150,6 @@ Partial Friend Class Joken2Dlg
                 Mes = "正しいデータを入力してください。"
                 GoTo Chk_Return1
             End If
-            For i = 0 To 2
-                cbogomu.Items.Add(SysZai_Renamed(i).yobi)
-            Next
             cbogomu.Visible = True
             If LevelFlag = 2 Then
                 If Val(TxtZai(3).Text) <= 0 Then

@@ -50,6 +50,4 @@
 	Public WithEvents _txtN値_8 As System.Windows.Forms.TextBox
 #End Region
 	Private 層No As Short
-	Private sounoFlag As Boolean
-	Private kigoFlag As Boolean
 End Class

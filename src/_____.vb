@@ -26,17 +26,14 @@ Partial Friend Class 土質柱状図
     End Sub
 
     ''' <summary>
-    ''' The swap back to the text box happens only on every second Leave; the first Leave only sets
-    ''' sounoFlag. The same toggle applies to cmbkigo with kigoFlag.
+    ''' The swap back to the text box happens when the focus really leaves the combo, not on a
+    ''' Leave raised while the form's active control is still the combo. cmbkigo does the same.
     ''' </summary>
     Private Sub cmb_souno_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmb_souno.Leave
-        If sounoFlag Then
+        If ActiveControl IsNot cmb_souno Then
             txt層区分(層No).Visible = True
             txt層区分(層No).Text = cmb_souno.Text
             cmb_souno.Visible = False
-            sounoFlag = False
-        Else
-            sounoFlag = True
         End If
     End Sub
 
@@ -48,13 +45,10 @@ Partial Friend Class 土質柱状図
     End Sub
 
     Private Sub cmbkigo_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbkigo.Leave
-        If kigoFlag Then
+        If ActiveControl IsNot cmbkigo Then
             txt記号(層No).Visible = True
             txt記号(層No).Text = cmbkigo.Text
             cmbkigo.Visible = False
-            kigoFlag = False
-        Else
-            kigoFlag = True
         End If
     End Sub
 

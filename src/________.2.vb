@@ -40,13 +40,10 @@ Partial Friend Class 土質柱状図液状化
 	
 	Private Sub cmb_souno_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmb_souno.Leave
 		
-		If sounoFlag Then
+		If ActiveControl IsNot cmb_souno Then
 			txt層区分(層No).Visible = True
 			txt層区分(層No).Text = cmb_souno.Text
 			cmb_souno.Visible = False
-			sounoFlag = False
-		Else
-			sounoFlag = True
 		End If
 		
 	End Sub
@@ -61,13 +58,10 @@ Partial Friend Class 土質柱状図液状化
 	End Sub
 	
 	Private Sub cmbkigo_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbkigo.Leave
-		If kigoFlag Then
+		If ActiveControl IsNot cmbkigo Then
 			txt記号(層No).Visible = True
 			txt記号(層No).Text = cmbkigo.Text
 			cmbkigo.Visible = False
-			kigoFlag = False
-		Else
-			kigoFlag = True
 		End If
 	End Sub
 	

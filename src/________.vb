@@ -13,11 +13,5 @@ Partial Friend Class 土質柱状図液状化
     '変数定義
     '''''''''''''''''''''''''''''''''''''''''
     Private 層No As Short '画面データの層No
-    ''' <summary>
-    ''' Both flags start False, as Boolean fields do, and keep their value for as long as this form
-    ''' instance exists.
-    ''' </summary>
-    Private sounoFlag As Boolean
-    Private kigoFlag As Boolean
 
 End Class

@@ -40,4 +40,21 @@ Module Behind
         If kata_hantei = "IB" Then P_Size.Kozo = 2
         SelectMenu()
     End Sub
+
+    ''' <summary>Runs act while a timer cancels each window it opens, as a user would.</summary>
+    Public Sub Closing(ByVal act As Action)
+        Dim before = System.Windows.Forms.Application.OpenForms.Cast(Of Form).ToList()
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For i = System.Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
+                                   If Not before.Contains(System.Windows.Forms.Application.OpenForms(i)) Then System.Windows.Forms.Application.OpenForms(i).DialogResult = DialogResult.Cancel
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
 End Module

@@ -1,22 +1,6 @@
 Imports System.IO
 
 Public Class DialogTests
-    ''' <summary>Clicks while a timer closes each window the click opens, as a user would.</summary>
-    Private Sub ClickClosing(ByVal item As ToolStripItem)
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For i = System.Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
-                                   If System.Windows.Forms.Application.OpenForms(i) IsNot Forms.StartMain Then System.Windows.Forms.Application.OpenForms(i).Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            item.PerformClick()
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub CancelInOpenOrSaveAsLeavesDataAndFileAlone()
         Start()
@@ -28,11 +12,11 @@ Public Class DialogTests
         With Forms.StartMain
             .Filename = saved
             .CMDialog1Open.FileName = saved
-            ClickClosing(.mnuFileItem(1))
+            Closing(AddressOf .mnuFileItem(1).PerformClick)
             Assert.Equal(1234.0, P_Size.Hi)
             Assert.Equal(saved, .Filename)
             .CMDialog1Save.FileName = other
-            ClickClosing(.mnuFileItem(2))
+            Closing(AddressOf .mnuFileItem(2).PerformClick)
             Assert.False(File.Exists(other))
         End With
     End Sub

@@ -1,15 +1,21 @@
+Imports System.Reflection
+
 Public Class InputTests
     ''' <summary>
     ''' 製品形状: a pull-out allowance typed into its box (index 5 at level 1, 12 at level 2)
     ''' gives the allowable bend angles 2・sin⁻¹(ua / 2B) and 2・sin⁻¹(ua / 2H), which 設定 stores.
+    ''' B is the outer width of the cells just ticked, whatever the last 設定 stored.
     ''' </summary>
-    <Fact>
-    Public Sub PullOutAllowanceGivesAllowableBendAngles()
-        EnterDesign(2, line:="IB")
-        ' B = 2000 + 2 × 300, H = 1500 + 250 + 250; ua 15 at level 1 and 30 at level 2.
-        Assert.Equal(0.33055 * PAI / 180, Inro.θha_rad(0), 12)
+    <Theory>
+    <InlineData(1, 0.33055, 0.66111)>
+    <InlineData(2, 0.19757, 0.39514)>
+    Public Sub PullOutAllowanceGivesAllowableBendAngles(ByVal cells As Short, ByVal θh1 As Double, ByVal θh2 As Double)
+        EnterDesign(2, cells:=cells, line:="IB")
+        ' B = 2000 + 2 × 300 or 2000 + 1500 + 300 + 250 + 300, H = 1500 + 250 + 250; ua 15 at
+        ' level 1 and 30 at level 2.
+        Assert.Equal(θh1 * PAI / 180, Inro.θha_rad(0), 12)
         Assert.Equal(0.42972 * PAI / 180, Inro.θva_rad(0), 12)
-        Assert.Equal(0.66111 * PAI / 180, Inro.θha_rad(1), 12)
+        Assert.Equal(θh2 * PAI / 180, Inro.θha_rad(1), 12)
         Assert.Equal(0.85944 * PAI / 180, Inro.θva_rad(1), 12)
     End Sub
 
@@ -37,5 +43,64 @@ Public Class InputTests
         j0.Opt_lvl(0).Checked = True
         Assert.False(j0.frmLVL2.Visible)
         j0.Close()
+    End Sub
+
+    ''' <summary>
+    ''' 土質柱状図 (both forms): the class and symbol picked in row 1's combos stay in row 1 when
+    ''' the focus moves on, with one Leave a move as Mono raises them.
+    ''' </summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub SoilClassAndSymbolStayInTheirRow(ByVal liquid As Boolean)
+        Start()
+        So_cnt = 2
+        Dim f As Object = If(liquid, CObj(Forms.土質柱状図液状化), Forms.土質柱状図)
+        f.Show()
+        f.txt層区分(0).Focus()
+        f.cmb_souno.Text = "砂質シルト"
+        f.txt層厚(0).Focus()
+        f.txt記号(0).Focus()
+        f.cmbkigo.SelectedIndex = 1
+        f.txt層区分(1).Focus()
+        Dim row = {f.txt層区分(0).Visible, f.txt記号(0).Visible, f.txt層区分(0).Text, f.txt記号(0).Text}
+        f.Close()
+        Assert.Equal({True, True, "砂質シルト", "C"}, row)
+    End Sub
+
+    ''' <summary>製品形状: 設定 refused by a level-2 check leaves the three rubber grades as they are.</summary>
+    <Fact>
+    Public Sub RefusedSettingKeepsTheRubberGrades()
+        EnterDesign(2)
+        Dim j2 = Forms.Joken2Dlg
+        j2.Show()
+        j2.TxtZai(3).Text = "0"
+        For k = 1 To 2
+            Closing(AddressOf j2.cmdOK.PerformClick)
+        Next
+        Dim grades = j2.cbogomu.Items.Count
+        j2.Close()
+        Assert.Equal(3, grades)
+    End Sub
+
+    ''' <summary>
+    ''' 縦締条件: a new tendon span gives 設定 its effective stress, the one Enter in the span box
+    ''' gives.
+    ''' </summary>
+    <Fact>
+    Public Sub TendonSpanGivesItsEffectiveStressWithoutEnter()
+        EnterDesign()
+        Dim first = PC_def.Spe
+        Dim stored = New List(Of Double)
+        For Each enter In {False, True}
+            Dim p1 = Forms.Join1Dlg
+            p1.Show()
+            p1.txtLp.Text = "40"
+            If enter Then GetType(Join1Dlg).GetMethod("txtLp_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(p1, {p1.txtLp, New KeyEventArgs(Keys.Enter)})
+            p1.cmdOk.PerformClick()
+            stored.Add(PC_def.Spe)
+        Next
+        Assert.True(stored(0) < first)
+        Assert.Equal(stored(1), stored(0))
     End Sub
 End Class
