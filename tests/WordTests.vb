@@ -1,6 +1,13 @@
 Imports System.IO
 
 Public Class WordTests
+    ''' <summary>Runs 印刷 > ワードに出力 and returns the lines the Word stand-in wrote to name.</summary>
+    Private Shared Function WordReport(ByVal name As String) As String()
+        File.Delete(name)
+        Forms.StartMain.mnuPrintToWord_Click(Nothing, EventArgs.Empty)
+        Return File.ReadAllLines(name)
+    End Function
+
     ''' <summary>
     ''' 印刷 > ワードに出力 at level 2 with liquefaction: the progress dialog runs the report into
     ''' the Word stand-in, which writes the bookmarks to PC02.txt when the program makes Word
@@ -10,9 +17,7 @@ Public Class WordTests
     <Fact>
     Public Sub WordOutputFillsTheReportFromSectionOneToTheLast()
         EnterDesign(2, True)
-        File.Delete("PC02.txt")
-        Forms.StartMain.mnuPrintToWord_Click(Nothing, EventArgs.Empty)
-        Dim report = File.ReadAllLines("PC02.txt")
+        Dim report = WordReport("PC02.txt")
         Assert.Contains("S0101_ShapeType" & vbTab & "1層1連", report)
         Assert.Contains("S0102_Bo" & vbTab & "2.600", report)
         Assert.Contains("S0103_AreaConst" & vbTab & "1.00", report)
@@ -28,9 +33,7 @@ Public Class WordTests
     <Fact>
     Public Sub SoilFigureShowsEachLayersThickness()
         EnterDesign()
-        File.Delete("PC01.txt")
-        Forms.StartMain.mnuPrintToWord_Click(Nothing, EventArgs.Empty)
-        Dim labels = File.ReadAllLines("PC01.txt").Select(Function(l) l.Split(vbTab)).Where(Function(f) f(0) = "S0201_Image" And f.Length = 3).Select(Function(f) f(2))
+        Dim labels = WordReport("PC01.txt").Select(Function(l) l.Split(vbTab)).Where(Function(f) f(0) = "S0201_Image" And f.Length = 3).Select(Function(f) f(2))
         Assert.Contains("5.000", labels)
     End Sub
 
@@ -41,10 +44,8 @@ Public Class WordTests
     <Fact>
     Public Sub TwoCellRightWallTableEndsWithTheCalculatedTotal()
         EnterDesign(1, cells:=2)
-        File.Delete("PC01.txt")
-        Forms.StartMain.mnuPrintToWord_Click(Nothing, EventArgs.Empty)
         Dim total = Enumerable.Range(0, 36).Last(Function(r) SpS(3).t_Array(r, 0) <> 0)
-        Dim report = File.ReadAllLines("PC01.txt")
+        Dim report = WordReport("PC01.txt")
         Assert.Contains("S0502_R_Acr" & Format(total, "00") & vbTab & Format(SpS(3).t_Array(total - 1, 0), "#,##0.00000"), report)
         Assert.Contains("S0502_R_Acr12" & vbTab & Format(SpS(3).t_Array(total, 0), "#,##0.00000"), report)
     End Sub
