@@ -108,6 +108,9 @@ Module liquidbas
         Next
         Jisin_Renamed(0).liquid_h = 0
         Jisin_Renamed(1).liquid_h = 0
+        For k = 0 To 1
+            ReDim Jisin_Renamed(k).smax_Out(2), Jisin_Renamed(k).δsmaxa(2), Jisin_Renamed(k).δsmax(2)
+        Next
         s = 0
         ' This finds the first layer whose bottom lies below the water table hw. Its Depth is the
         ' midpoint between hw and its bottom, and s stays at its top. If no layer reaches below

@@ -40,19 +40,26 @@ Public Class CalcTests
     ''' <summary>
     ''' 計算実行 again after 土質柱状図 lowers, then raises, the gravel's N value: with both layers
     ''' liquefied the settlement grows, and once the gravel holds again it is that of the start.
+    ''' Then the sand raised to 8 no longer liquefies at level 1, whose settlement, allowance and
+    ''' verdict become those of a fresh start.
     ''' </summary>
     <Fact>
     Public Sub RecalculationAfterRaisedNValueDropsTheLayerNoLongerLiquefied()
         EnterDesign(2, True, sandN:=4)
         Dim fresh = Jisin_Renamed(1).δsmax(0)
-        For Each n In {"4", "30"}
-            Dim soil = Forms.土質柱状図液状化
-            soil.Show()
-            soil.txtN値(1).Text = n
-            soil.cmdOK.PerformClick()
-            Calculate()
-            If n = "4" Then Assert.True(Jisin_Renamed(1).δsmax(0) > fresh)
-        Next
+        Dim recalculate = Sub(layer As Integer, n As String)
+                              Dim soil = Forms.土質柱状図液状化
+                              soil.Show()
+                              soil.txtN値(layer).Text = n
+                              soil.cmdOK.PerformClick()
+                              Calculate()
+                          End Sub
+        recalculate(1, "4")
+        Assert.True(Jisin_Renamed(1).δsmax(0) > fresh)
+        recalculate(1, "30")
         Assert.Equal(fresh, Jisin_Renamed(1).δsmax(0))
+        Assert.True(Jisin_Renamed(0).δsmax(0) > 0)
+        recalculate(0, "8")
+        Assert.Equal({0.0, 0.0, 0.0}, {Jisin_Renamed(0).δsmax(0), Jisin_Renamed(0).δsmaxa(0), Jisin_Renamed(0).smax_Out(0)})
     End Sub
 End Class
