@@ -104,6 +104,7 @@ Module liquidbas
             For k = 0 To 1
                 C_data(i).FL(k) = -1
                 C_data(i).Jiquid(k) = 0
+                C_data(i).DE(k) = 0
             Next
         Next
         Jisin_Renamed(0).liquid_h = 0

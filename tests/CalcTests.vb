@@ -60,6 +60,6 @@ Public Class CalcTests
         Assert.Equal(fresh, Jisin_Renamed(1).δsmax(0))
         Assert.True(Jisin_Renamed(0).δsmax(0) > 0)
         recalculate(0, "8")
-        Assert.Equal({0.0, 0.0, 0.0}, {Jisin_Renamed(0).δsmax(0), Jisin_Renamed(0).δsmaxa(0), Jisin_Renamed(0).smax_Out(0)})
+        Assert.Equal({0.0, 0.0, 0.0, 0.0}, {Jisin_Renamed(0).δsmax(0), Jisin_Renamed(0).δsmaxa(0), Jisin_Renamed(0).smax_Out(0), C_data(0).DE(0)})
     End Sub
 End Class
