@@ -152,7 +152,7 @@ Module Calc_touka
 
             ' Seita is the opening per joint divided by a lever arm from the neutral axis.
             If Kaiseki = 0 Then   'ミリあたりΔ/シュミレーションに使えるSp1/C_Size.L　Seita
-                If SpS(1).flag = 0 Then '1回目で選ばれた方がcataではない場合
+                If Flag2 = 0 Then '1回目で選ばれた方がcataではない場合
                     SpS(Kaiseki).Seita = SpS(Kaiseki).Derta_d / (SpS(Kaiseki).D(SpS(Kaiseki).Pc_Cnt - 1) - SpS(Flag2).Kai)  'ミリあたりΔ/シュミレーションに使えるSp1/C_Size.L　Seita
                 Else
                     SpS(Kaiseki).Seita = SpS(Kaiseki).Derta_d / (C_Size.Bo - SpS(Kaiseki).D(0) - SpS(Flag2).Kai)  'ミリあたりΔ/シュミレーションに使えるSp1/C_Size.L　Seita
