@@ -225,6 +225,8 @@ ERROR_OpenFile:
 
 ERROR_CloseFile:
 378:
+        If ArrayNum <> 0 Then FileClose(ArrayNum)
+        Cursor.Current = System.Windows.Forms.Cursors.Default
         'エラー時 メッセージ
 380:    MsgBox("ﾌｧｲﾙを閉じるときにｴﾗｰが発生しました。もう一度実行してください。", MsgBoxStyle.Exclamation)
     End Sub
