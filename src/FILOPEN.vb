@@ -71,9 +71,9 @@ Module FILOPEN
     ''' until nSec seconds have passed.
     ''' </summary>
     Public Sub JustWait(ByRef nSec As Short)
-        Dim Start_time As Single
+        Dim Start_time As Double
         Start_time = DateAndTime.Timer
-        Do While DateAndTime.Timer < (Start_time + nSec)
+        Do While (DateAndTime.Timer - Start_time + 86400) Mod 86400 < nSec
         Loop
     End Sub
 
@@ -509,9 +509,9 @@ Module FILOPEN
         FileOpen(FileNo, path, OpenMode.Input)
 
         ' The second read overwrites the first, so kata_hantei keeps the second value in the file.
-        Input(1, kata_hantei)
+        Input(FileNo, kata_hantei)
         'ヘッダー
-        Input(1, kata_hantei)
+        Input(FileNo, kata_hantei)
 
         FileClose(FileNo)
 
@@ -520,6 +520,7 @@ Module FILOPEN
 Err_INI_LOAD:
         MsgBox("iniﾌｧｲﾙ読込み中にエラーが発生しました。" & Chr(13) & Chr(13) & "エラー番号:" & CStr(Err.Number) & Chr(13) & "エラー内容：" & Err.Description, MsgBoxStyle.Exclamation)
         INI_LOAD = 1
+        If FileNo <> 0 Then FileClose(FileNo)
     End Function
 
     ''' <summary>
