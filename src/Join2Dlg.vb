@@ -20,29 +20,30 @@ Friend Class Join2Dlg
 	'　戻値：なし
 	'　備考：
 	'=========================================================================
-	Sub Haikin(ByRef dist As Double)
+	Sub Haikin(ByRef dist As Double, ByRef PCXY() As PC_XY, ByRef Y_Cnt As Short)
 		
 		Dim i, j, kasen_cnt As Short
 		Dim haikin_xy(,) As Double
 		
-		' Haikin overwrites PCXY_data and Ydata_Cnt directly, not just the display copy.
+		' Haikin fills the rows and count it is given: the saved ones at load, the shown ones
+		' from Calc and the distance box.
 		Call haiti(haikin_xy, dist)
 		
 		' Automatic placement always gives two rows: two X positions when Kata is 1, three
 		' otherwise.
-		Ydata_Cnt = 2
+		Y_Cnt = 2
 		If P_Size.Kata = 1 Then
 			kasen_cnt = 2
 		Else
 			kasen_cnt = 3
 		End If
 		
-		For i = 0 To Ydata_Cnt - 1
+		For i = 0 To Y_Cnt - 1
 			' D(0) of each row is the Y coordinate; D(1) to D(kasen_cnt) are the X coordinates.
-			PCXY_data(i).D(0) = DataFcvt(haikin_xy(i, 0), 3, 5)
-			PCXY_data(i).X_Cnt = kasen_cnt
+			PCXY(i).D(0) = DataFcvt(haikin_xy(i, 0), 3, 5)
+			PCXY(i).X_Cnt = kasen_cnt
 			For j = 1 To kasen_cnt
-				PCXY_data(i).D(j) = DataFcvt(haikin_xy(i, j), 3, 5)
+				PCXY(i).D(j) = DataFcvt(haikin_xy(i, j), 3, 5)
 			Next 
 		Next 
 	End Sub
@@ -171,7 +172,7 @@ Friend Class Join2Dlg
 		
 		si = Xy_InputCheck
 		If si = -1 Then Exit Sub
-		If ListViewXY.Items.Count > 36 Then
+		If ListViewXY.Items.Count >= 36 Then
 			MsgBox("設定できるＰＣ配置データは３６個所が最大です。")
 			Exit Sub
 		End If
@@ -257,18 +258,13 @@ Friend Class Join2Dlg
 			Next 
 		End If
 		
-		Haikin(CDbl(Txt_xy(11).Text))
-		For i = 0 To Ydata_Cnt - 1
-			ListViewXY.Items.Add(Format(PCXY_data(i).D(0), "##0.000"))
-			For j = 1 To PCXY_data(i).X_Cnt
-				ListViewXY.Items(i).SubItems.Add(Format(PCXY_data(i).D(j), "##0.000"))
-			Next 
-			PCXY_disp(i).X_Cnt = PCXY_data(i).X_Cnt
-			For j = 0 To PCXY_data(i).X_Cnt
-				PCXY_disp(i).D(j) = PCXY_data(i).D(j)
+		Haikin(CDbl(Txt_xy(11).Text), PCXY_disp, Ydisp_Cnt)
+		For i = 0 To Ydisp_Cnt - 1
+			ListViewXY.Items.Add(Format(PCXY_disp(i).D(0), "##0.000"))
+			For j = 1 To PCXY_disp(i).X_Cnt
+				ListViewXY.Items(i).SubItems.Add(Format(PCXY_disp(i).D(j), "##0.000"))
 			Next 
 		Next 
-		Ydisp_Cnt = Ydata_Cnt
 		
 		'ListViewのソート処理
 		ListViewXY.ListViewItemSorter = New ListViewItemComparer(0)
@@ -311,6 +307,10 @@ Err_Renamed:
 		If ListViewXY.Items.Count < 1 Then
 			strMsg = "正しいデータを入力してください。"
 			MsgBox(strMsg)
+			Exit Sub
+		End If
+		If Not IsNumeric(Txt_xy(11).Text) Then
+			MsgBox("ハンチからの距離を入力してください。")
 			Exit Sub
 		End If
 		PCFlag(1) = 1
@@ -517,7 +517,7 @@ Err_Renamed:
 		
 		' With no saved rows, the rows are placed automatically from the saved distance.
 		If Ydata_Cnt = 0 Then
-			Haikin(P_Size.C_dist)
+			Haikin(P_Size.C_dist, PCXY_data, Ydata_Cnt)
 		End If
 		For i = 0 To Ydata_Cnt - 1
 			ListViewXY.Items.Add(Format(PCXY_data(i).D(0), "##0.000"))
@@ -632,7 +632,7 @@ Err_Renamed:
 		
 		' Recomputes only when the distance differs from Calc_dist, so an unchanged value keeps
 		' rows edited by hand.
-		If index = 11 And CDbl(Txt_xy(11).Text) <> Calc_dist Then
+		If index = 11 AndAlso CDbl(Txt_xy(11).Text) <> Calc_dist Then
 			If ListViewXY.Items.Count > 0 Then
 				For i = 0 To ListViewXY.Items.Count - 1
 					lsvItem = New System.Windows.Forms.ListViewItem
@@ -640,18 +640,13 @@ Err_Renamed:
 					ListViewXY.Items.Remove(lsvItem)
 				Next 
 			End If
-			Haikin(CDbl(Txt_xy(11).Text))
-			For i = 0 To Ydata_Cnt - 1
-				ListViewXY.Items.Add(Format(PCXY_data(i).D(0), "##0.000"))
-				For j = 1 To PCXY_data(i).X_Cnt
-					ListViewXY.Items(i).SubItems.Add(Format(PCXY_data(i).D(j), "##0.000"))
-				Next 
-				PCXY_disp(i).X_Cnt = PCXY_data(i).X_Cnt
-				For j = 0 To PCXY_data(i).X_Cnt
-					PCXY_disp(i).D(j) = PCXY_data(i).D(j)
+			Haikin(CDbl(Txt_xy(11).Text), PCXY_disp, Ydisp_Cnt)
+			For i = 0 To Ydisp_Cnt - 1
+				ListViewXY.Items.Add(Format(PCXY_disp(i).D(0), "##0.000"))
+				For j = 1 To PCXY_disp(i).X_Cnt
+					ListViewXY.Items(i).SubItems.Add(Format(PCXY_disp(i).D(j), "##0.000"))
 				Next 
 			Next 
-			Ydisp_Cnt = Ydata_Cnt
 			Calc_dist = CDbl(Txt_xy(11).Text)
 			
 			'ListViewのソート処理
