@@ -209,7 +209,6 @@ Partial Friend Class Joken2Dlg
 		Me._Frmkata_0.Controls.Add(Me._TxtSize_0)
 		Me._Frmkata_0.Controls.Add(Me._TxtSize_2)
 		Me._Frmkata_0.Controls.Add(Me._TxtSize_4)
-		Me._Frmkata_0.Controls.Add(Me._Frmkata_2)
 		Me._Frmkata_0.Controls.Add(Me._TxtSize_5)
 		Me._Frmkata_0.Controls.Add(Me._TxtSize_6)
 		Me._Frmkata_0.Controls.Add(Me._TxtSize_10)
@@ -1705,6 +1704,7 @@ Partial Friend Class Joken2Dlg
 		Me.Controls.Add(Me._Frmkata_0)
 		Me.Controls.Add(Me.cmdCancel)
 		Me.Controls.Add(Me.cmdOK)
+		Me.Controls.Add(Me._Frmkata_2)
 		Me.Controls.Add(Me._Frmkata_1)
 		Me.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
