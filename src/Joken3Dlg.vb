@@ -93,11 +93,11 @@ Err_Msg:
         ' digits only, so "1.5.2" is stored as 1.5.
         J3Replace = 0
         If LiquidFlag = 1 Then
-            If Zai.Blen <> Val(Txtliquid(1).Text) Then
+            If Liquidlist(1) = 1 AndAlso Zai.Blen <> Val(Txtliquid(1).Text) Then
                 Zai.Blen = Val(Txtliquid(1).Text)
                 J3Replace = 1
             End If
-            If Zai.Mlen <> Val(Txtliquid(0).Text) Then
+            If Liquidlist(0) = 1 AndAlso Zai.Mlen <> Val(Txtliquid(0).Text) Then
                 Zai.Mlen = Val(Txtliquid(0).Text)
                 J3Replace = 1
             End If
@@ -113,12 +113,14 @@ Err_Msg:
                 If Zai.R_h = 0 Then J3Replace = 1
                 Zai.R_h = 1
             Else
+                If Zai.R_h <> 0 Then J3Replace = 1
                 Zai.R_h = 0
             End If
             If chk_hv(1).CheckState = System.Windows.Forms.CheckState.Checked Then
                 If Zai.R_v = 0 Then J3Replace = 1
                 Zai.R_v = 1
             Else
+                If Zai.R_v <> 0 Then J3Replace = 1
                 Zai.R_v = 0
             End If
             If Zai.Rlen <> Val(Txtliquid(3).Text) Then
