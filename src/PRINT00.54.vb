@@ -147,6 +147,7 @@ Partial Module Print00
             Call Lprint(imgprt, DataFMTH(S_data.Z, 3, 7, 5), drwFont12, 14.5)
             CurrentY += pp.Height * unit_lin
         End With
+        Apn.Dispose()
 
     End Sub
 #End Region
