@@ -46,11 +46,12 @@ Partial Module Print00
                     CurrentY = CurrentY + strHeight * 2
                 End If
                 j = 0
-                For i = 1 To 20
+                For i = 0 To So_cnt - 1
                     ' Only depths with 0 < FL <= 1 are listed; FL of 0 or less, or above 1, prints
                     ' no row.
                     If C_data(i).FL(j) <= 1 And C_data(i).FL(j) > 0 Then
-                        Lprint(imgprt, "計算深度" & Space(1) & DataFMTH(C_data(i).Depth, 3, 6, 5) & "ｍ" & DataFMTH(C_data(i).h, 3, 6, 5) & "× 0.05 ＝" & DataFMTH(Jisin_Renamed(j).δsmax_s(0, i), 3, 6, 5), drwFont12, 4)
+                        Lprint(imgprt, "計算深度" & Space(1) & DataFMTH(C_data(i).Depth, 3, 6, 5) & "ｍ" & DataFMTH(C_data(i).h, 3, 6, 5) & "× 0.05 ＝" & DataFMTH(Jisin_Renamed(j).δsmax_s(1, i), 3, 6, 5), drwFont12, 4)
+                        CurrentY = CurrentY + strHeight * 1.2
                     End If
                 Next i
                 CurrentY = CurrentY + strHeight
@@ -85,9 +86,10 @@ Partial Module Print00
                 j = 1
 
                 j = 1
-                For i = 1 To 20
+                For i = 0 To So_cnt - 1
                     If C_data(i).FL(j) <= 1 And C_data(i).FL(j) > 0 Then
                         Lprint(imgprt, "計算深度" & Space(1) & DataFMTH(C_data(i).Depth, 3, 6, 5) & "ｍ" & DataFMTH(C_data(i).h, 3, 6, 5) & "× 0.05 ＝" & DataFMTH(Jisin_Renamed(j).δsmax_s(1, i), 3, 6, 5), drwFont12, 4)
+                        CurrentY = CurrentY + strHeight * 1.2
                     End If
                 Next i
                 CurrentY = CurrentY + strHeight
@@ -128,6 +130,7 @@ Partial Module Print00
                 '******************************************************
             End If
         End If
+        pn.Dispose()
     End Sub
     Public Sub Print_LH_2(ByRef imgprt As String)
         Call Print_Z9_1(imgprt, 1)
