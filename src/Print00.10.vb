@@ -267,6 +267,7 @@ Partial Module Print00
             CurrentY = linDy1
         End If
 
+        solidpen.Dispose()
         Gra = Nothing
 
     End Sub
