@@ -189,7 +189,7 @@ Partial Module Print00
             Call Lprint(imgPrt, str, drwFont11, 1.0#)
             Call LLine(imgPrt, str, Print00.drwFont11)
 
-            str = " 8"
+            str = " 9"
             Call Lprint(imgPrt, str, drwFont11, 17.7#)
             Print00.CurrentY = Print00.CurrentY + Prt.unit * 0.6#
             str = "　4－2 縦締めＰＣ鋼材　"
@@ -287,7 +287,7 @@ Partial Module Print00
             Call LLine(imgPrt, str, Print00.drwFont11)
 
             If LevelFlag = 2 Then
-                str = " 65"
+                str = " 26"
             Else
                 str = " 24"
             End If
@@ -371,7 +371,7 @@ Partial Module Print00
             Call LLine(imgPrt, str, Print00.drwFont11)
 
             If LevelFlag = 2 Then
-                str = " 24"
+                str = " 34"
             Else
                 str = " 28"
             End If
@@ -385,7 +385,7 @@ Partial Module Print00
             If LevelFlag = 2 Then
                 str = " 34"
             Else
-                str = " 38"
+                str = " 28"
             End If
 
             Call Lprint(imgPrt, str, drwFont11, 17.5#)
@@ -427,6 +427,7 @@ Partial Module Print00
             Call Lprint(imgPrt, str, drwFont11, 17.5#)
 
         End With
+        pen.Dispose()
     End Sub
 
 End Module
