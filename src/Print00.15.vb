@@ -91,7 +91,7 @@ Partial Module Print00
                         Call Lprint2(imgprt, Fml, "＋", drwFont12, drwFont12) 'KENSAKU SYUSEI
                         Fml = "＋"
                     End If
-                    If SpS(Mxs).Pc_Cnt > Mxi Then
+                    If SpS(Mxs).Pc_Cnt <= Mxi Then
                     Else
                         Call Lprint2(imgprt, Fml, Trim(Str(SpS(Mxs).n(Mxi))) + "×", drwFont12, drwFont12) 'KENSAKU SYUSEI
                         Fml = Trim(Str(SpS(Mxs).n(Mxi))) + "×"
