@@ -48,6 +48,7 @@ Partial Module Print00
         ' folder. The image is drawn at its own pixel size.
         Dim img1 As Image = ImageFromFile(My.Application.Info.DirectoryPath & "\" & "template\IMG\" & "図－解2.4.7等価曲げ剛性の算出.bmp")
         grp.DrawImage(img1, CurrentX, CurrentY, img1.Width, img1.Height)  '寸法を元に表示
+        img1.Dispose()
 
         ' The advance of 13 lines is fixed and does not depend on the image height. A taller
         ' bitmap would overlap the caption.
@@ -95,6 +96,7 @@ Partial Module Print00
 
         Dim img11 As Image = ImageFromFile(My.Application.Info.DirectoryPath & "\" & "template\IMG\" & "Moment_siki.bmp")
         grp.DrawImage(img11, CurrentX, CurrentY, img11.Width, img11.Height)  '寸法を元に表示
+        img11.Dispose()
 
         CurrentY += S2 * 3.5
         Lprint(imgprt, "　ここに、可とうボックスカルバート１ブロックの半分の長さＸ＝" & DataFMT(Define.Gosei.X_data, 1, 4, 5) & " m（可とう", drwFont12, 2)
