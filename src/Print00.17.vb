@@ -62,6 +62,7 @@ Partial Module Print00
         ' The template is drawn first and fills the page. All text printed afterwards overlays the
         ' diagram.
         grp.DrawImage(pImage, 0, 0, 850, 1111)
+        pImage.Dispose()
 
         '******************************************************************
         'タイトル印字
@@ -385,6 +386,7 @@ Partial Module Print00
 
         ' This releases only the local reference. The Graphics still belongs to g_p or g_f.
         grp = Nothing
+        Pens.Dispose()
     End Sub
 
 End Module
