@@ -69,6 +69,7 @@ Partial Module Print00
             ' The schematic goes down first at a fixed 800 x 1131 size, a 1:1.414 page shape, so
             ' the text drawn afterwards lands on top of it.
             .DrawImage(img, 0, 0, 800, 1131)
+            img.Dispose()
 
             '****************************************
             If printflag = 0 Then
@@ -153,12 +154,11 @@ Partial Module Print00
                         CurrentX = dummy
                         Lprint(imgPrt, "sinｉθ＋Ｂ･sin{（nc3＋1）θ}", drwFont12, 5.6)
                     Else
-                        Lprint(imgPrt, "2Ｂ･Σ", drwFont12, 4.3)
+                        Cprint(imgPrt, "2Ｂ･Σ", drwFont12, 4.3, dummy)
                         CurrentY = CurrentY - (TmpSizeY * 0.8)
-                        msize = .MeasureString("nc", drwFont9)
+                        msize = .MeasureString("nc3", drwFont9)
                         dummy = dummy - (msize.Width / Prt.unit)
                         Lprint(imgPrt, "nc3", drwFont9, dummy)
-                        CurrentY = CurrentY + (TmpSizeY * 1.8)
                         CurrentY = CurrentY + (TmpSizeY * 1.8)
                         Lprint(imgPrt, "i=1", drwFont9, dummy)
                         CurrentY = stkY
@@ -385,6 +385,7 @@ Partial Module Print00
             ' those digits. HeniH is printed as stored, not added up here.
             Lprint(imgPrt, "　＝" & DataFMT(Gosei.Derut_c(0), 6, 8, 5) & "＋" & DataFMT(Gosei.Derut_sp(0) / 1000, 6, 8, 5) & "＝ " & DataFMT(Gosei.HeniH, 6, 8, 5) & " m", drwFont12, 3)
         End With
+        pen.Dispose()
 
     End Sub
 
