@@ -227,6 +227,7 @@ Partial Module Print00
                 Call Lprint(imgprt, "すなわちレベル２地震動時において目地は離間しないと見なす。", drwFont12, 2)
             End If
         End With
+        myp.Dispose()
 
     End Sub
 
