@@ -278,6 +278,8 @@ Partial Module Print00
 
         End With
 
+        objPen1.Dispose()
+
     End Sub
 
 
