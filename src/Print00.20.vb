@@ -245,6 +245,7 @@ Partial Module Print00
                 End If
             End If
         End With
+        PenRed.Dispose()
     End Sub
 
     Public Sub Print_15P(ByRef imgprt As String)
@@ -290,5 +291,6 @@ Partial Module Print00
 
             Call Print_Wa1(imgprt)
         End With
+        PenRed.Dispose()
     End Sub
 End Module
