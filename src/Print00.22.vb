@@ -166,6 +166,7 @@ Partial Module Print00
                 Lprint(imgprt, " となり、安全である。", drwFont12, Xp)
             End If
         End With
+        c1.Dispose()
 
     End Sub
 
