@@ -85,6 +85,7 @@ Partial Module Print00
             pointr = New Point() {New Point(CInt(Kei_X(1)), CInt(Kei_Y(1))), New Point(CInt(Kei_X(2)), CInt(Kei_Y(2))), New Point(CInt(Kei_X(3)), CInt(Kei_Y(3))), New Point(CInt(Kei_X(4)), CInt(Kei_Y(4))), New Point(CInt(Kei_X(5)), CInt(Kei_Y(5)))}
 
             .DrawLines(penx, pointr)
+            penx.Dispose()
 
             ' Return to the βh row so the fraction lines up with its label.
             CurrentY = y1
