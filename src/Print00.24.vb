@@ -173,8 +173,10 @@ Partial Module Print00
             Lprint((imgprt), "e4v＝cos(μ･βv･L)･cosh(μ･βv･L)", drwFont12, 2.5)
             Lprint((imgprt), "＝" & DataFMTH(E4v(js), 4, 12, 5), drwFont12, 15)
         End With
+        myPen.Dispose()
         Exit Sub
 ERR_Renamed:
+        If Not myPen Is Nothing Then myPen.Dispose()
         MsgBox("印刷エラー")
     End Sub
 
