@@ -145,6 +145,7 @@ Partial Module Print00
         '----- Ｃxh計算式 -----
         Print_Cx1_H(imgprt)
         '----- 後処理 -----
+        pen.Dispose()
         g1 = Nothing
     End Sub
 
