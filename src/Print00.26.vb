@@ -143,6 +143,7 @@ Partial Module Print00
         arr(3) = New Point(dblDeriveX(4), dblDeriveY(4))
         arr(4) = New Point(dblDeriveX(5), dblDeriveY(5))
         gr.Graphics.DrawLines(pen1, arr)
+        pen1.Dispose()
         CurrentY = YP
         Call LineLen2(imgprt, "β2＝", drwFont12, 5.8, 2.8)
         CurrentY = CurrentY - (yy * 0.6)
