@@ -157,6 +157,7 @@ Partial Module Print00
                 Lprint(imgprt, " となり、安全である。", drwFont12, Psx)
             End If
         End With
+        drwPen.Dispose()
 
     End Sub
 
