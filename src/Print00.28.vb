@@ -176,5 +176,6 @@ Partial Module Print00
             Lprint(imgprt, " 1", drwFont12, 13.3)
             Lprint(imgprt, " 1", drwFont12, 15.5)
         End With
+        penBlue.Dispose()
     End Sub
 End Module
