@@ -226,6 +226,7 @@ Partial Module Print00
         CurrentY += (k1 * 2.2)        '###201
         Psisu(imgprt, "      ＝" & DataFMT(Gosei.A(1), 6, 9, 5) & " m^2", drwFont12, 3.3)     '###201
 
+        itPen.Dispose()
     End Sub
 
 End Module
