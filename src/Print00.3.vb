@@ -167,6 +167,7 @@ Partial Module Print00
                 End If
             Next i
         End With
+        gPen.Dispose()
     End Sub
 
 #End Region
