@@ -69,6 +69,7 @@ Partial Module Print00
         ' The cursor moves down by the bitmap's own height, so the caption below follows the image
         ' size.
         CurrentY = CurrentY + imgdata.Height
+        imgdata.Dispose()
 
         Call Lprint(imgprt, "図 5-1-a   鋼材配置", drwFont12, 6)
         CurrentY = CurrentY + hgt * 3
@@ -78,6 +79,7 @@ Partial Module Print00
         imgdata = ImageFromFile(My.Application.Info.DirectoryPath + "\template\IMG\図5－1－b鋼材配置.bmp")
         Call g.Graphics.DrawImage(imgdata, CurrentX, CurrentY, imgdata.Width, imgdata.Height)
         CurrentY = CurrentY + imgdata.Height
+        imgdata.Dispose()
 
         Call Lprint(imgprt, "図 5-1-b   鋼材配置", drwFont12, 6)
         CurrentY = CurrentY + hgt * 2
@@ -87,6 +89,7 @@ Partial Module Print00
         CurrentY = CurrentY + hgt * 1.2
         Call Lprint(imgprt, "Ａc・ｙｃ＝Ｅp／Ｅc・{2・Ａp・(ｄ1－Ｘ)＋2・Ａp・(ｄ2－Ｘ)}", drwFont12, 3.5)
         CurrentY = CurrentY + hgt * 2
+        pen.Dispose()
 
     End Sub
 
@@ -154,6 +157,7 @@ Partial Module Print00
         imgdata = ImageFromFile(My.Application.Info.DirectoryPath + "\template\IMG\図5－1鋼材配置.bmp")
         Call g.Graphics.DrawImage(imgdata, CurrentX, CurrentY, imgdata.Width, imgdata.Height)
         CurrentY = CurrentY + imgdata.Height
+        imgdata.Dispose()
 
         Call Lprint(imgprt, "図 5-1 鋼材配置", drwFont12, 5)
         CurrentY = CurrentY + hgt * 1.5
