@@ -242,9 +242,9 @@ Partial Module Print00
             xDmline(0) = orgX1 + C_Size.Bo / 2 * DrwScale + 0.5 * Prt.unit
             xDmline(1) = orgX1 + C_Size.Bo / 2 * DrwScale + 0.1 * Prt.unit
             yDmline(0) = orgY1 - C_Size.Ho / 2 * DrwScale
-            ' Hi is dimensioned centred on orgY1.
-            yDmline(1) = orgY1 - C_Size.Hi / 2 * DrwScale
-            yDmline(2) = orgY1 + C_Size.Hi / 2 * DrwScale
+            ' Hi is dimensioned from the opening top edge, T1 below the outline top.
+            yDmline(1) = orgY1 - (C_Size.Ho / 2 - C_Size.T1) * DrwScale
+            yDmline(2) = orgY1 - (C_Size.Ho / 2 - C_Size.T1 - C_Size.Hi) * DrwScale
             yDmline(3) = orgY1 + C_Size.Ho / 2 * DrwScale
             Dmline_H(imgPrt, 3, strTmp, xDmline, yDmline, 1)
 
@@ -369,8 +369,8 @@ Partial Module Print00
             strTmp(0) = DataFMT(C_Size.Hi, 3, 7, 5)
             xDmline(0) = orgX1 + C_Size.Bo / 2 * DrwScale + 0.5 * Prt.unit
             xDmline(1) = orgX1 + C_Size.Bo / 2 * DrwScale + 0.1 * Prt.unit
-            yDmline(0) = orgY1 - C_Size.Hi / 2 * DrwScale
-            yDmline(1) = orgY1 + C_Size.Hi / 2 * DrwScale
+            yDmline(0) = orgY1 - (C_Size.Ho / 2 - C_Size.T1) * DrwScale
+            yDmline(1) = orgY1 - (C_Size.Ho / 2 - C_Size.T1 - C_Size.Hi) * DrwScale
             Dmline_H(imgPrt, 1, strTmp, xDmline, yDmline, 1)
         End If
 
