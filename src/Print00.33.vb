@@ -199,7 +199,7 @@ Partial Module Print00
             ' D(0) holds the row's Y and D(1) to D(X_Cnt) hold its X positions, so this loop
             ' starts at 1.
             For [char] = 1 To PCXY_data(WXY).X_Cnt
-                dXYpoint = New Rectangle(CInt(CX - (C_Size.Bo / 2 - PCXY_data(WXY).D([char])) * DK), CInt(CY + (C_Size.Ho / 2 - PCXY_data(WXY).D(0)) * DK), Prt.unit * 0.05, Prt.unit * 0.07)
+                dXYpoint = New Rectangle(CInt(CX - (C_Size.Bo / 2 - PCXY_data(WXY).D([char])) * DK - Prt.unit * 0.05 / 2), CInt(CY + (C_Size.Ho / 2 - PCXY_data(WXY).D(0)) * DK - Prt.unit * 0.05 / 2), Prt.unit * 0.05, Prt.unit * 0.05)
                 gc.DrawEllipse(drwPEN, dXYpoint)
             Next
         Next
@@ -238,6 +238,7 @@ Partial Module Print00
         ' CurrentY is left below the list for whatever prints next.
         CurrentY = CInt(CurrentY + Prt.unit * 1.6)
         '配列後処理
+        drwPEN.Dispose()
         gc = Nothing
     End Sub
 
