@@ -158,9 +158,9 @@ Partial Module Print00
             SH = CInt(3 * Prt.unit - RR)
             .DrawRectangle(bPen, CX, CY, SW, SH)
 
-            CX = CInt(kx + LL / 2)
+            CX = CInt(kx + LL / 2 - R)
             CY = CInt(ky - HH / 2 + RR)
-            SW = CInt(-R)
+            SW = CInt(R)
             SH = CInt(3 * Prt.unit - RR)
             .DrawRectangle(bPen, CX, CY, SW, SH)
 
@@ -384,6 +384,7 @@ Partial Module Print00
             ' output follows it.
             CurrentY = CInt(ky + HH / 2 + 0.2 * Prt.unit)
         End With
+        bPen.Dispose()
 
     End Sub
 End Module
