@@ -146,7 +146,7 @@ Module Print00
             t(1) = ey1 - (0.1 * Prt.unit)
             Dmline_W(imgprt, 1, s, p, t, 3)
             str = "EI"
-            ss = .MeasureString(str, drwFont9)
+            ss = .MeasureString(str, drwFont10)
             CurrentX = ey + ((dy + dy1) * 3) + 0.2 * Prt.unit
             CurrentY = ey1 - ss.Height - (0.1 * Prt.unit)
             .DrawString(str, drwFont10, Brushes.Black, CurrentX, CurrentY)
@@ -206,7 +206,7 @@ Module Print00
             by(1) = ey1 + dy
             bf(2) = bf(1) + (dy / 2.0#)
             ' The drops add up to 0.4 units at bf(6), the centre of box 4, and the curve then
-            ' rises back by 0.36 units.
+            ' rises back by the same 0.4 units.
             by(2) = by(1) + (0.1 * Prt.unit)
             bf(3) = bf(2) + dy + dy1
             by(3) = by(2) + (0.1 * Prt.unit)
@@ -221,9 +221,9 @@ Module Print00
             bf(8) = bf(7) + dy + dy1
             by(8) = by(7) - (0.08 * Prt.unit)
             bf(9) = bf(8) + dy + dy1
-            by(9) = by(8) - (0.08 * Prt.unit)
+            by(9) = by(8) - (0.1 * Prt.unit)
             bf(10) = bf(9) + dy + dy1
-            by(10) = by(9) - (0.08 * Prt.unit)
+            by(10) = by(9) - (0.1 * Prt.unit)
             bf(11) = bf(10) + (dy / 2.0#)
             by(11) = by(10) - (0.1 * Prt.unit)
             ' Each Point takes indices 1 to 11, shifted down by one. The Double coordinates are
@@ -253,6 +253,7 @@ Module Print00
             ' starts clear of the figure.
             CurrentY = ey1 + dy + (1.0# * Prt.unit)
         End With
+        teb.Dispose()
     End Sub
 
 
