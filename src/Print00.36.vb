@@ -357,6 +357,7 @@ Partial Module Print00
             CurrentY = TMARGIN + 13 * Prt.unit
 
         End With
+        p.Dispose()
 
     End Sub
 
