@@ -373,7 +373,7 @@ L0:
             End If
         Else
 
-            bMoji = sign & Mid(bMoji, 2, Len(bMoji))
+            bMoji = sign & bMoji
 
             If VB.Right(VB.Left(bMoji, Len(bMoji) - Y), 1) = " " Then
                 txt = VB.Left(bMoji, Len(bMoji) - Y - 1) & "0"
