@@ -158,6 +158,7 @@ Partial Module Print00
                 End If
             Next
 		End With
+		dPen.Dispose()
 
     End Sub
 End Module
