@@ -173,5 +173,6 @@ Partial Module Print00
             Next
         End If
         l_Obj = Nothing
+        obgMoji.Dispose()
     End Sub
 End Module
