@@ -288,6 +288,7 @@ Partial Module Print00
             ' above shifts everything it prints.
             Print_Dentatu_H(imgprt)
         End With
+        pen.Dispose()
 
     End Sub
 
