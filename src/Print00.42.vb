@@ -188,6 +188,7 @@ Partial Module Print00
             CurrentY = CurrentY + Define.Prt.unit * 0.8
             Lprint(imgPrt, "   ・可とうボックスカルバートスパン：Ｌs＝ " & DataFMTV(Define.Zai.Tugite, 1, 5, 5) & "ｍ　と仮定して計算を行う。", drwFont12, 1)
         End If
+        pn.Dispose()
         ' The Graphics belongs to the event args, so the reference is only dropped here, not
         ' disposed.
         g = Nothing
@@ -291,6 +292,7 @@ Partial Module Print00
         End If
         CurrentY = Print_Z1(imgPrt, pn, LMARGIN + 10 * Define.Prt.unit, YB + (Define.C_Size.Ho / 2 * dOneColmRealWidth), GageH, dOneColmRealWidth, 0)
 
+        pn.Dispose()
         g = Nothing
     End Sub
 #End Region
