@@ -71,6 +71,7 @@ Partial Module Print00
             imgx = ImageFromFile(My.Application.Info.DirectoryPath & "\template" & "\IMG\" & fname)
             .DrawImage(imgx, 80, CurrentY)
             CurrentY += imgx.Height
+            imgx.Dispose()
 
             CurrentY += Define.Prt.unit * 0.8
 
@@ -153,9 +154,9 @@ Partial Module Print00
                 CurrentY += Define.Prt.unit * 0.8
             End If
 
-            ' Concrete pipe only, so the fixed "1-5" matches STR3.
+            ' Concrete pipe only, so the fixed "1-7" matches STR3.
             If Define.P_Size.Kozo <> 2 Then
-                Lprint(imgPrt, " 1-5 可とう性継手スパン", drwFont12, 1)
+                Lprint(imgPrt, " 1-7 可とう性継手スパン", drwFont12, 1)
                 CurrentY += Define.Prt.unit * 0.8
                 Lprint(imgPrt, "   ・可とうボックスカルバートスパン：Ｌs＝ " & DataFMTV(Define.Zai.Tugite, 1, 5, 5) & "ｍ　と仮定して計算を行う。", drwFont12, 1)
             End If
