@@ -641,6 +641,7 @@ Partial Module Print00
         CurrentY = CurrentY + sHgt * 0.61
         Lprint(imgprt, "θv1,θv2", drwFont11, 4.1)
 
+        p.Dispose()
         G = Nothing
     End Sub
 End Module
