@@ -17,6 +17,7 @@ Partial Module Print00
         Dim y1 As Double
         Dim x2 As Integer
         Dim y2 As Integer
+        Dim nRows As Short
 
         s = New System.Drawing.SizeF
 
@@ -51,28 +52,31 @@ Partial Module Print00
         x1 = LMARGIN + (Prt.unit * 1)
         yTop = y1
         x2 = Prt.unit * 16.5
-        ' The outer frame is nine text lines high at 1.22 spacing, matching the ruled rows below.
-        y2 = s.Height * 9 * 1.22
+        ' The outer frame is nine text lines high (eight without the converted-wavelength row) at
+        ' 1.22 spacing, matching the ruled rows below.
+        nRows = 9
+        If P_Size.Kozo = 2 Then nRows = 8
+        y2 = s.Height * nRows * 1.22
         g.DrawRectangle(p, x1, yTop, x2, y2)
 
         ' This vertical rule separates the item and formula columns from the value column.
         x1 = x1 + (Prt.unit * 14.5)
         yTop = y1
         x2 = x1
-        y2 = y1 + s.Height * 9 * 1.22
+        y2 = y1 + s.Height * nRows * 1.22
         g.Drawline(p, x1, yTop, x2, y2)
 
 
-        ' FS = 0 is the heavier rule under the header. FS = 6 skips one row because the Uh(Z)
+        ' FS = 0 is the heavier rule under the header. The last FS skips one row because the Uh(Z)
         ' formula takes two lines.
-        For FS = 0 To 6
+        For FS = 0 To nRows - 3
             If FS = 0 Then
                 p.Width = 2
             Else
                 p.Width = 1
             End If
             x1 = LMARGIN + (Prt.unit * 1)
-            If FS = 6 Then
+            If FS = nRows - 3 Then
                 yTop = y1 + (s.Height * 1.2 * (FS + 2))
             Else
                 yTop = y1 + (s.Height * 1.2 * (FS + 1))
@@ -161,6 +165,7 @@ Partial Module Print00
 
         ' This leaves CurrentY below the table for the next section.
         CurrentY = CurrentY + (s.Height * 1.21)          '行送り
+        p.Dispose()
         g = Nothing
     End Sub
 End Module
