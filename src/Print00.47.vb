@@ -211,6 +211,7 @@ Partial Module Print00
 
 
         CurrentY = CurrentY + sgSize.Height * 1.2
+        g.Dispose()
         gObj = Nothing
 
 
