@@ -201,6 +201,7 @@ Partial Module Print00
             Lprint(imgprt, "ＰＣ鋼材の有効係数", drwFont12, 3)
             Lprint(imgprt, DataFMTH(PC_def.Eta, 3, 5, 5), drwFont12, 15)
         End With
+        Pn.Dispose()
     End Sub
 
 End Module
