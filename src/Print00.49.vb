@@ -200,6 +200,7 @@ Partial Module Print00
 
             Next ii
         End With
+        pen.Dispose()
 
     End Sub
 
