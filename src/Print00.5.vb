@@ -246,5 +246,9 @@ Partial Module Print00
             End If
         Next j
 
+        ' Move below the frame's bottom edge so the next output starts clear of the table.
+        CurrentY = Y1 + 11.812 * bb
+        mypen.Dispose()
+
     End Sub
 End Module
