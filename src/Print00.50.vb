@@ -102,7 +102,7 @@ Partial Module Print00
                     Case 0
                         If pos = 0 Then
                             ST = " ｺﾝｸﾘｰﾄ"
-                        ElseIf pos = Int(i / 2) Then
+                        ElseIf pos = Int((i + 1) / 2) Then
                             ST = "ＰＣ鋼材"
                         ElseIf pos = (i + 1) Then
                             ST = " 合 計"
@@ -169,6 +169,7 @@ Partial Module Print00
 	
         Next pos
         KETA = Nothing
+        whitePen.Dispose()
 
     End Sub
 End Module
