@@ -128,7 +128,7 @@ Partial Module Print00
                     CurrentY = CurrentY + CharH * 0.2
                     Cprint(imgprt, "-1", drwFont9, PosX, PosX)
                     CurrentY = CurrentY - CharH * 0.2
-                    Cprint(imgprt, "(" & DataFMT(Inro.δa(0) / 1000.0#, 3, 6, 5) & "／2／" & DataFMT(C_Size.Bo, 5, 9, 5) & "）", drwFont12, PosX, PosX)
+                    Cprint(imgprt, "(" & DataFMT(Inro.δa(0) / 1000.0#, 3, 6, 5) & "／2／" & DataFMT(C_Size.Bo, 3, 6, 5) & "）", drwFont12, PosX, PosX)
                     CurrentY = CurrentY + CharH * 1.2
                     i = 0
                     ' The index selects the seismic level: 0 is level 1 and 1 is level 2.
