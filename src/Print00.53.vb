@@ -206,6 +206,7 @@ Partial Module Print00
             CurrentY = CurrentY + Sz.Height * C_unit
 
         End With
+        pn.Dispose()
 
     End Sub
 
