@@ -128,6 +128,7 @@ Partial Module Print00
 
         ' This only drops the reference; the Graphics is not disposed here.
         Gx = Nothing
+        p1.Dispose()
     End Sub
 
 
