@@ -55,7 +55,7 @@ Partial Module Print00
         CurrentY = CurrentY + h * 0.5
         Cprint(imgprt, "R", drwFont9, g, g)
         CurrentY = CurrentY - h * 0.5
-        Cprint(imgprt, "h　＜θa", drwFont12, g, g)
+        Cprint(imgprt, "V　＜θa", drwFont12, g, g)
         CurrentY = CurrentY + h * 2
         Cprint(imgprt, "Ｃ", drwFont12, 4.0, g)
         CurrentY = CurrentY + h * 0.5
