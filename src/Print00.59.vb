@@ -177,6 +177,7 @@ Partial Module Print00
         CurrentY = CurrentY + O * 1.2
         Lprint(imgprt, "　 ＝" + DataFMT(Jisin_Renamed(j).P_d(1), 3, 11, 5) + " kN", drwFont12, 3)  '● 1
 
+        dtPn.Dispose()
         ' The Graphics belongs to the event args, so only the reference is dropped here.
         O3 = Nothing
     End Sub
