@@ -229,6 +229,7 @@ Partial Module Print00
             ' image is drawn at its own pixel size at the current position.
             gr = ImageFromFile(My.Application.Info.DirectoryPath + "\template\IMG\Print_Furo_1.bmp")
             .DrawImage(gr, CurrentX, CurrentY, gr.Width, gr.Height)
+            gr.Dispose()
 
         End With
     End Sub
@@ -268,7 +269,7 @@ Partial Module Print00
             Do While 1
                 ' Only the single character after each ^ is drawn in drwFont6 as an exponent, so
                 ' "m^4" gives m and then a small 4. CurrentX moves by the width of the text before
-                ' the ^, measured in drwFont12.
+                ' the ^, measured in drwFont12, and then by the width of the exponent.
                 i = InStr(1, Buf, "^", CompareMethod.Text)
                 If i = 0 Then
                     If Buf <> "" Then
@@ -280,6 +281,8 @@ Partial Module Print00
                 size = .MeasureString(Mid(Buf, 1, i - 1), drwFont12)
                 CurrentX = CurrentX + size.Width
                 .DrawString(Mid(Buf, i + 1, 1), drwFont6, Brushes.Black, CurrentX, CurrentY)
+                size = .MeasureString(Mid(Buf, i + 1, 1), drwFont6)
+                CurrentX = CurrentX + size.Width
                 ' Buf is ByRef and is consumed from the front here, so a variable passed as Buf
                 ' comes back shortened.
                 Buf = Mid(Buf, i + 2)
