@@ -187,6 +187,7 @@ Partial Module Print00
             Lprint(imgprt, "　 ＝" & DataFMT(Jisin_Renamed(Index).P_d(1), 3, 11, 5) & " kN", drwFont12, 3)
             CurrentY = CurrentY + LY * 2
         End With
+        drwPen.Dispose()
     End Sub
 
 End Module
