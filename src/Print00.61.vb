@@ -123,6 +123,7 @@ Partial Module Print00
         CurrentY = CurrentY + p_y * 1.2
         Cprint(imgprt, "　  ＝0.7071×", drwFont12, 3, xpos)
         Lprint(imgprt, DataFMT(Jisin_Renamed(0).Mv, 3, 7, 5) & "＝" & DataFMT(Jisin_Renamed(0).Mv_d, 3, 7, 5) & " kN･m", drwFont12, xpos)
+        gp_2.Dispose()
 
     End Sub
 
