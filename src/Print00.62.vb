@@ -144,6 +144,7 @@ Partial Module Print00
         CurrentY = CurrentY + y1 * 1.2
         Call Cprint(imgprt, "　  ＝0.7071×", drwFont12, 3, R)
         Call Lprint(imgprt, DataFMT(Jisin_Renamed(1).Mv, 3, 7, 5) & "＝" & DataFMT(Jisin_Renamed(1).Mv_d, 3, 7, 5) & " kN･m", drwFont12, R)
+        p1.Dispose()
 
     End Sub
 
