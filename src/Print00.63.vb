@@ -103,6 +103,7 @@ Partial Module Print00
 
         ' The Graphics belongs to the event args, so only the reference is dropped.
         grp = Nothing
+        pen0.Dispose()
     End Sub
 
     Public Sub Print_Meji_h2(ByRef imgprt As String)
@@ -182,5 +183,6 @@ Partial Module Print00
         End If
 
         grp = Nothing
+        pen0.Dispose()
     End Sub
 End Module
