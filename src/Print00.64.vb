@@ -99,6 +99,7 @@ Partial Module Print00
             Call Lprint(imgprt, "となり、安全である。", drwFont12, Len2)
         End If
 
+        PenP.Dispose()
         ' Only the local reference is released; the Graphics still belongs to the event args.
         Gr = Nothing
     End Sub
