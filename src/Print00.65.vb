@@ -119,6 +119,8 @@ Partial Module Print00
             Lprint(imgprt, "となり、安全である。", drwFont12, 2.5)
         End If
 
+        Pen1.Dispose()
+
         ' This only drops the reference. The Graphics belongs to the event args and is not
         ' disposed here.
         drwGraphics = Nothing
