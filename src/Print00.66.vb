@@ -242,7 +242,7 @@ Partial Module Print00
 
             CurrentY = CurrentY + hoji * 2
             Call Cprint(imgprt, "Ｐa＝", drwFont12, 3, Zero) : Call Cprint(imgprt, DataFMTV(PC_def.Spy, 0, 6, 5), drwFont12, Zero, Zero)
-            Call Cprint(imgprt, "×" & DataFMT(PC_def.AP, 1, 6, 5) & "×10", drwFont12, Zero, Zero) : Call Cprint(imgprt, "-3", drwFont12, Zero, Zero)
+            Call Cprint(imgprt, "×" & DataFMT(PC_def.AP, 1, 6, 5) & "×10", drwFont12, Zero, Zero) : Call Cprint(imgprt, "-3", drwFont9, Zero, Zero)
             Call Lprint(imgprt, "＝" & DataFMT(Jisin_Renamed(1).Pa, 3, 11, 5) & " kN", drwFont12, Zero)
             CurrentY = CurrentY + hoji * 2
             Call Cprint(imgprt, "Ｔn＝", drwFont12, 3, Zero)
