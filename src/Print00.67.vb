@@ -101,6 +101,7 @@ Partial Module Print00
 			End If
 			
 		End With
+		WK_Pen.Dispose()
 	End Sub
 	
 	Public Sub Print_Wa2(ByRef imgprt As String)
@@ -173,5 +174,6 @@ Partial Module Print00
 				Call Lprint(imgprt, "となり、安全である。", drwFont12, 2.5)
 			End If
 		End With
+		WK_Pen.Dispose()
 	End Sub
 End Module
