@@ -177,7 +177,7 @@ Partial Module Print00
             Lprint(imgprt, "1", drwFont12, 6.6)
             CurrentY = CurrentY + Prt.unit * 0.5
             Lprint(imgprt, "2", drwFont12, 6.6)
-            CurrentY = CurrentY + Prt.unit * 0.6
+            CurrentY = CurrentY - Prt.unit * 0.3
             Lprint(imgprt, "Ｕh2(Ｚ)＝" & DataFMT(T_data.Uv(1), 4, 6, 5) & " m", drwFont12, 7.2)
             CurrentY = CurrentY + Prt.unit * 1.0
         End If
