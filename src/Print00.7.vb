@@ -83,6 +83,7 @@ Partial Module Print00
             bpict = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\5．地盤の急変部.bmp")
             .DrawImage(bpict, CurrentX, CurrentY, bpict.Width, bpict.Height)
             CurrentY = CurrentY + bpict.Height + th * 1
+            bpict.Dispose()
 
             Call Lprint(imgprt, "（急変部には、可とうボックスカルバートを設置する。）", drwFont12, 2.5)
             CurrentY = CurrentY + th * 3
@@ -129,6 +130,7 @@ Partial Module Print00
             CurrentY = CurrentY + th * 1.2
             Call Lprint(imgprt, "＝" & DataFMT(HS_data.Ts, 3, 6, 5) & " sec", drwFont12, 5)
         End With
+        rpen1.Dispose()
 
     End Sub
 
