@@ -253,6 +253,7 @@ Partial Module Print00
 
         If LevelFlag = 2 Then
             If P_Size.Kozo = 2 Then
+                i = 1
 
                 If Inro.δh(i) > Inro.δa(i) Or Inro.δv(i) > Inro.δa(i) _
                 Or Inro.θh_rad(i) > Inro.θha_rad(i) Or Inro.θv_rad(i) > Inro.θva_rad(i) Then
