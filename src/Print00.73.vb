@@ -69,6 +69,7 @@ Partial Module Print00
             ' The diagram is drawn at its own pixel size, and nothing below uses imag.Height for
             ' layout.
             .DrawImage(imag, CurrentX, CurrentY, imag.Width, imag.Height)
+            imag.Dispose()
 
             CurrentY = CurrentY_bf
 
@@ -129,6 +130,7 @@ Partial Module Print00
                 ' Cprint returns as the end of the previous text, so consecutive pieces join on
                 ' one line.
                 Cprint(imgprt, "＝" & DataFMT(Zai.Tugite, 2, 6, 5) & "×{", drwFont12, 4.7, xp2)
+                xp3 = xp2
 
                 ' The rising loop prints mm+1 terms when SL is odd and mm terms otherwise. The
                 ' falling loop below adds mm more, so the total is always SL. The middle term
@@ -141,7 +143,7 @@ Partial Module Print00
                         End If
                         Cprint(imgprt, "tan(", drwFont12, xp2, xp2)
                         If i > 2 Then
-                            Cprint(imgprt, Trim(Str(i - 2)) & "×", drwFont12, xp2, xp2)
+                            Cprint(imgprt, Trim(Str(i - 1)) & "×", drwFont12, xp2, xp2)
                         End If
                         If i > 1 Then
                             Cprint(imgprt, DataFMT(Jisin_Renamed(L).T_a(1), 3, 5, 5) & "＋", drwFont12, xp2, xp2)
@@ -163,7 +165,7 @@ Partial Module Print00
                         End If
                         Cprint(imgprt, "tan(", drwFont12, xp2, xp2)
                         If i > 2 Then
-                            Cprint(imgprt, Trim(Str(i - 2)) & "×", drwFont12, xp2, xp2)
+                            Cprint(imgprt, Trim(Str(i - 1)) & "×", drwFont12, xp2, xp2)
                         End If
                         If i > 1 Then
                             Cprint(imgprt, DataFMT(Jisin_Renamed(L).T_a(1), 3, 5, 5) & "＋", drwFont12, xp2, xp2)
@@ -181,7 +183,7 @@ Partial Module Print00
                 For i = mm To 1 Step -1
                     Cprint(imgprt, "＋tan(", drwFont12, xp2, xp2)
                     If i > 2 Then
-                        Cprint(imgprt, Trim(Str(i - 2)) & "×", drwFont12, xp2, xp2)
+                        Cprint(imgprt, Trim(Str(i - 1)) & "×", drwFont12, xp2, xp2)
                     End If
                     If i > 1 Then
                         Cprint(imgprt, DataFMT(Jisin_Renamed(L).T_a(1), 3, 5, 5) & "＋", drwFont12, xp2, xp2)
@@ -200,6 +202,7 @@ Partial Module Print00
             Else  '偶数
 
                 Cprint(imgprt, "＝" & DataFMT(Zai.Tugite, 2, 6, 5) & "×（", drwFont12, 4.7, xp2)
+                xp3 = xp2
 
                 If SL Mod 2 = 1 Then
                     For i = 1 To mm + 1
@@ -248,7 +251,7 @@ Partial Module Print00
                     End If
                 Next i
 
-                Cprint(imgprt, "｝", drwFont12, xp2, xp2)
+                Cprint(imgprt, "）", drwFont12, xp2, xp2)
 
             End If
 
@@ -309,7 +312,7 @@ Partial Module Print00
                             End If
                             Cprint(imgprt, "tan(", drwFont12, xp2, xp2)
                             If i > 2 Then
-                                Cprint(imgprt, Trim(Str(i - 2)) & "×", drwFont12, xp2, xp2)
+                                Cprint(imgprt, Trim(Str(i - 1)) & "×", drwFont12, xp2, xp2)
                             End If
                             If i > 1 Then
                                 Cprint(imgprt, DataFMT(Jisin_Renamed(L).T_a(1), 3, 5, 5) & "＋", drwFont12, xp2, xp2)
@@ -328,7 +331,7 @@ Partial Module Print00
                             End If
                             Cprint(imgprt, "tan(", drwFont12, xp2, xp2)
                             If i > 2 Then
-                                Cprint(imgprt, Trim(Str(i - 2)) & "×", drwFont12, xp2, xp2)
+                                Cprint(imgprt, Trim(Str(i - 1)) & "×", drwFont12, xp2, xp2)
                             End If
                             If i > 1 Then
                                 Cprint(imgprt, DataFMT(Jisin_Renamed(L).T_a(1), 3, 5, 5) & "＋", drwFont12, xp2, xp2)
@@ -345,7 +348,7 @@ Partial Module Print00
                     For i = mm To 1 Step -1
                         Cprint(imgprt, "＋tan(", drwFont12, xp2, xp2)
                         If i > 2 Then
-                            Cprint(imgprt, Trim(Str(i - 2)) & "×", drwFont12, xp2, xp2)
+                            Cprint(imgprt, Trim(Str(i - 1)) & "×", drwFont12, xp2, xp2)
                         End If
                         If i > 1 Then
                             Cprint(imgprt, DataFMT(Jisin_Renamed(L).T_a(1), 3, 5, 5) & "＋", drwFont12, xp2, xp2)
@@ -354,6 +357,7 @@ Partial Module Print00
                         If CurrentX > Prt.unit * 16 And i <> 1 Then
                             CurrentY = CurrentY + fb * 1.2
                             Lprint(imgprt, " ", drwFont12, 7)
+                            xp2 = xp3
                         End If
                     Next i
                     Cprint(imgprt, "｝", drwFont12, xp2, xp2)
@@ -375,6 +379,7 @@ Partial Module Print00
                             If CurrentX > Prt.unit * 16 Then
                                 CurrentY = CurrentY + fb * 1.2
                                 Lprint(imgprt, " ", drwFont12, 7)
+                                xp2 = xp3
                             End If
                         Next i
                     Else
