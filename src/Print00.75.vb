@@ -60,6 +60,7 @@ Partial Module Print00
             img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\14－2 マンホールとカルバート接続部での変位状況.bmp")
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
             CurrentY = CurrentY + img.Height + Msg_H * 1
+            img.Dispose()
 
             Lprint(imgprt, "マンホールとカルバート接続部での変位状況", drwFont12, 3)
             CurrentY = CurrentY + Msg_H * 2
