@@ -166,6 +166,7 @@ Partial Module Print00
             drwImage = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\継手変位係数.wmf")
             ' 800 × 1131 keeps the A4 proportion: 800 / 1131 ≈ 0.707 ≈ 210 / 297.
             .DrawImage(drwImage, 0, 30, 800, 1131)
+            drwImage.Dispose()
             If Pagefmt = 0 Then
                 ' This resets CurrentY to the top margin plus two lines, which replaces the
                 ' advance made before the picture.
@@ -219,6 +220,7 @@ Partial Module Print00
             CurrentY = CurrentY + cty3 * 2.0#
             drwImage = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\低減係数.WMF")
             .DrawImage(drwImage, 0, 0, 800, 1131)
+            drwImage.Dispose()
             If Pagefmt = 0 Then
                 CurrentY = FILOPEN.TMARGIN + cty3 * 2.0#
                 If LevelFlag = 2 And PageCount >= 6 And S_data.SvChack = 1 Then
