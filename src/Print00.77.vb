@@ -141,7 +141,6 @@ Partial Module Print00
             Call Psisu(imgprt, "(kN/m^2)", drwFont12, 11.8)
             Call Lprint(imgprt, DataFMTVH(S_data.Gs, 0, 7, 5), drwFont12, 14)
 
-            CurrentY = CurrentY + (drwSize.Height * p_size)
             CurrentY = CurrentY + (drwSize.Height * 0.6)
             Call Lprint(imgprt, "地", drwFont12, 1.5)
             CurrentY = CurrentY + (drwSize.Height * 0.6)
@@ -156,7 +155,6 @@ Partial Module Print00
             Call Psisu(imgprt, "(kN/m^2)", drwFont12, 11.8)
             Call Lprint(imgprt, DataFMTH(S_data.K2, 0, 7, 5), drwFont12, 14)
 
-            CurrentY = CurrentY + (drwSize.Height * p_size)
             CurrentY = CurrentY + (drwSize.Height * 0.6)
             Call Lprint(imgprt, "盤", drwFont12, 1.5)
             CurrentY = CurrentY + (drwSize.Height * 0.6)
@@ -184,6 +182,7 @@ Partial Module Print00
             CurrentY = CurrentY + (drwSize.Height * p_size)
 
         End With
+        drwPen.Dispose()
     End Sub
 
 End Module
