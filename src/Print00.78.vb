@@ -164,6 +164,7 @@ Partial Module Print00
         CurrentY = CurrentY + (sf.Height * s_gap)
 
 
+        p1.Dispose()
         gg = Nothing
     End Sub
 
