@@ -241,6 +241,7 @@ Partial Module Print00
             CurrentY = Q + h * (i * 1.2 + 3.4) + h * 0.2
 
         End With
+        wF.Dispose()
 
 
     End Sub
