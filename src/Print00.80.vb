@@ -236,6 +236,7 @@ Partial Module Print00
         ' This clears only the local reference. The Graphics belongs to the event arguments and is
         ' not disposed here.
         g = Nothing
+        GYpen.Dispose()
     End Sub
 
 End Module
