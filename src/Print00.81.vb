@@ -41,6 +41,7 @@ Partial Module Print00
             Cprint(imgprt, " 1-2 表層地盤の特性値Ｔ", drwFont12, 1, M0)
             CurrentY = CurrentY + sizey * 0.3
             Cprint(imgprt, "Ｇ", drwFont9, M0, M0)
+            CurrentY = CurrentY - sizey * 0.3
             CurrentY = CurrentY + sizey * 2
             Lprint(imgprt, "　要領（案）2.2.2.より次式で求める。", drwFont12, 2)
             CurrentY = CurrentY + sizey * 3
@@ -261,6 +262,7 @@ Partial Module Print00
             Psisu(imgprt, "；地下水位面より深い位置での土の有効単位体積重量(kN/m^3)", drwFont12, 6)
 
         End If
+        myPen.Dispose()
         ' This clears only the local reference. The Graphics belongs to the event args and is not
         ' disposed here.
         Ptr = Nothing
