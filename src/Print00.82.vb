@@ -169,6 +169,7 @@ Partial Module Print00
         ' This leaves CurrentY two lines below the last text so the next section starts after a
         ' gap.
         CurrentY = CurrentY + (w_wy * 2)
+        Denka.Dispose()
     End Sub
     Public Sub Print_L4P(ByRef imgprt As String)
 
@@ -201,5 +202,6 @@ Partial Module Print00
 
         ' CurrentY is already below the heading when Print_9H starts.
         Call Print_9H(imgprt)
+        Denka.Dispose()
     End Sub
 End Module
