@@ -75,6 +75,7 @@ Partial Module Print00
                         If .FL(i) <= 1 And .FL(i) > 0 Then
 
                             Lprint(imgprt, "計算深度" & Space(1) & DataFMTH(.Depth, 3, 6, 5) & "ｍ" & DataFMTH(.h, 3, 6, 5) & "× 0.05 ＝" & DataFMTH(Jisin_Renamed(i).δsmax_s(0, Dcm), 3, 6, 5), drwFont12, 4)
+                            CurrentY = CurrentY + LineP * 1.2
 
                         End If
                     End With
@@ -126,6 +127,7 @@ Partial Module Print00
 
                         If .FL(i) <= 1 And .FL(i) > 0 Then
                             Lprint(imgprt, "計算深度" & Space(1) & DataFMTH(.Depth, 3, 6, 5) & "ｍ" & DataFMTH(.h, 3, 6, 5) & "× 0.05 ＝" & DataFMTH(Jisin_Renamed(i).δsmax_s(0, Dcm), 3, 6, 5), drwFont12, 4)
+                            CurrentY = CurrentY + LineP * 1.2
 
                         End If
 
@@ -176,6 +178,7 @@ Partial Module Print00
 
         End If
 
+        drwPen.Dispose()
         ' This clears only the local reference; the event arguments stay with the print or paint
         ' event.
         img = Nothing
@@ -328,7 +331,7 @@ Partial Module Print00
 
                 ' After the loop j equals Zai.N_l(1), so this closing brace pairs with the opening
                 ' brace, which is printed only when Zai.N_l(1) > 2.
-                If j > 2 Then Cprint(imgprt, "）", drwFont12, Ts, Ts)
+                If j > 2 Then Cprint(imgprt, "｝", drwFont12, Ts, Ts)
 
                 CurrentY = CurrentY + LineP * 1.2
 
@@ -340,6 +343,7 @@ Partial Module Print00
         ' This spacing is added even when the section above was skipped.
         CurrentY = CurrentY + LineP * 3
 
+        drwPen.Dispose()
         img = Nothing
     End Sub
 
