@@ -438,6 +438,7 @@ Partial Module Print00
             ' CurrentY is left at the table's bottom edge for the next output.
             CurrentY = y + Prt.unit * 12
         End With
+        Pen_z1.Dispose()
 
         ' Restores the margin shifted at the start.
         LMARGIN = WP
