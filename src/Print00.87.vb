@@ -476,16 +476,16 @@ Partial Module Print00
                 ' Otherwise two voids are drawn. The left one starts T3 inside the left outer wall
                 ' with width Bi1; the right one is traced mirrored, starting T5 inside the right
                 ' wall with width Bi2.
-                CurrentX = CInt(cOX - (C_Size.Bo / 2 - C_Size.T3) * dblPitch)
+                CurrentX = CInt(cOX - (C_Size.Bo / 2 - C_Size.T3) * scl)
                 CurrentY = CInt(cOY - (C_Size.Ho / 2 - C_Size.T1 - C_Size.C) * dblPitch)
                 WData(1) = CurrentX : WData2(1) = CurrentY
-                WData(2) = WData(1) + C_Size.C * dblPitch : WData2(2) = WData2(1) - C_Size.C * dblPitch
-                WData(3) = WData(2) + (C_Size.Bi1 - C_Size.C * 2) * dblPitch : WData2(3) = WData2(2)
-                WData(4) = WData(3) + C_Size.C * dblPitch : WData2(4) = WData2(3) + C_Size.C * dblPitch
+                WData(2) = WData(1) + C_Size.C * scl : WData2(2) = WData2(1) - C_Size.C * dblPitch
+                WData(3) = WData(2) + (C_Size.Bi1 - C_Size.C * 2) * scl : WData2(3) = WData2(2)
+                WData(4) = WData(3) + C_Size.C * scl : WData2(4) = WData2(3) + C_Size.C * dblPitch
                 WData(5) = WData(4) : WData2(5) = WData2(4) + (C_Size.Hi - C_Size.C - C_Size.C) * dblPitch
-                WData(6) = WData(5) - C_Size.C * dblPitch : WData2(6) = WData2(5) + C_Size.C * dblPitch
-                WData(7) = WData(6) - (C_Size.Bi1 - C_Size.C * 2) * dblPitch : WData2(7) = WData2(6)
-                WData(8) = WData(7) - C_Size.C * dblPitch : WData2(8) = WData2(7) - C_Size.C * dblPitch
+                WData(6) = WData(5) - C_Size.C * scl : WData2(6) = WData2(5) + C_Size.C * dblPitch
+                WData(7) = WData(6) - (C_Size.Bi1 - C_Size.C * 2) * scl : WData2(7) = WData2(6)
+                WData(8) = WData(7) - C_Size.C * scl : WData2(8) = WData2(7) - C_Size.C * dblPitch
                 WData(9) = WData(8) : WData2(9) = WData2(8) - (C_Size.Hi - C_Size.C - C_Size.C) * dblPitch
 
                 ReDim Point_Renamed(8)
@@ -500,16 +500,16 @@ Partial Module Print00
                 Point_Renamed(8) = New System.Drawing.Point(CInt(WData(9)), CInt(WData2(9)))
                 .DrawLines(TPen, Point_Renamed)
 
-                CurrentX = CInt(cOX + (C_Size.Bo / 2 - C_Size.T5) * dblPitch)
+                CurrentX = CInt(cOX + (C_Size.Bo / 2 - C_Size.T5) * scl)
                 CurrentY = CInt(cOY - (C_Size.Ho / 2 - C_Size.T1 - C_Size.C) * dblPitch)
                 WData(1) = CurrentX : WData2(1) = CurrentY
-                WData(2) = WData(1) - C_Size.C * dblPitch : WData2(2) = WData2(1) - C_Size.C * dblPitch
-                WData(3) = WData(2) - (C_Size.Bi2 - C_Size.C * 2) * dblPitch : WData2(3) = WData2(2)
-                WData(4) = WData(3) - C_Size.C * dblPitch : WData2(4) = WData2(3) + C_Size.C * dblPitch
+                WData(2) = WData(1) - C_Size.C * scl : WData2(2) = WData2(1) - C_Size.C * dblPitch
+                WData(3) = WData(2) - (C_Size.Bi2 - C_Size.C * 2) * scl : WData2(3) = WData2(2)
+                WData(4) = WData(3) - C_Size.C * scl : WData2(4) = WData2(3) + C_Size.C * dblPitch
                 WData(5) = WData(4) : WData2(5) = WData2(4) + (C_Size.Hi - C_Size.C - C_Size.C) * dblPitch
-                WData(6) = WData(5) + C_Size.C * dblPitch : WData2(6) = WData2(5) + C_Size.C * dblPitch
-                WData(7) = WData(6) + (C_Size.Bi2 - C_Size.C * 2) * dblPitch : WData2(7) = WData2(6)
-                WData(8) = WData(7) + C_Size.C * dblPitch : WData2(8) = WData2(7) - C_Size.C * dblPitch
+                WData(6) = WData(5) + C_Size.C * scl : WData2(6) = WData2(5) + C_Size.C * dblPitch
+                WData(7) = WData(6) + (C_Size.Bi2 - C_Size.C * 2) * scl : WData2(7) = WData2(6)
+                WData(8) = WData(7) + C_Size.C * scl : WData2(8) = WData2(7) - C_Size.C * dblPitch
                 WData(9) = WData(8) : WData2(9) = WData2(8) - (C_Size.Hi - C_Size.C - C_Size.C) * dblPitch
                 ReDim Point_Renamed(8)
                 Point_Renamed(0) = New System.Drawing.Point(CInt(WData(1)), CInt(WData2(1)))
@@ -635,6 +635,7 @@ Partial Module Print00
 
         End With
 
+        TPen.Dispose()
         FILOPEN.LMARGIN = currentXSV
     End Sub
 
