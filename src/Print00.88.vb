@@ -206,6 +206,7 @@ Partial Module Print00
         ' This drops only the local reference; the Graphics belongs to the event args and is not
         ' disposed here.
         grx = Nothing
+        p1.Dispose()
     End Sub
 #End Region
 
