@@ -56,12 +56,15 @@ Partial Module Print00
             Call Lprint(imgprt, "＜ケース２＞", drwFont12, 2)
             CurrentY += y * 2
             Call Lprint(imgprt, "　⊿Ｔ＞ 0.3 sec であるので、地盤の急変部と見なし、地盤の急変部の長さ２Lの", drwFont12, 2)
+            CurrentY += y * 1.2
             Call Lprint(imgprt, "範囲内に斜面の中央から両側に30m間隔で、可とうボックスカルバートを設けること", drwFont12, 2)
+            CurrentY += y * 1.2
             Call Lprint(imgprt, "となる。", drwFont12, 2)
         End If
 
 
         gr = Nothing
+        Pen.Dispose()
 
     End Sub
 
