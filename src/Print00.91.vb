@@ -896,6 +896,7 @@ Partial Module Print00
             End If
 
         End With
+        RectPen.Dispose()
         ' Puts back the margin saved at the top. CShort keeps it a whole number, so an integer
         ' margin returns unchanged.
         FILOPEN.LMARGIN = CShort(LEFTMERGIN)
