@@ -172,6 +172,9 @@ Partial Module Print00
 
         End With
 
+        drwPen.Dispose()
+        drwBrush.Dispose()
+
     End Sub
 
 End Module
