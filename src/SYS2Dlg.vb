@@ -18,8 +18,8 @@ Friend Class SYS2Dlg
 
         For i = 0 To 4
             ' Even boxes hold strength and odd boxes hold Ec for the same grade. Val reads
-            ' non-numeric text as 0, so it passes the strength check but fails the Ec check.
-            If Val(TxtS2(i * 2).Text) < 0.0# Then
+            ' non-numeric text as 0, so it fails both the strength check and the Ec check.
+            If Val(TxtS2(i * 2).Text) <= 0.0# Then
                 msg = "コンクリートの設計基準強度の入力が相応しくありません。"
                 GoTo Err_Renamed
             ElseIf Val(TxtS2(1 + i * 2).Text) = 0.0# Then
