@@ -185,7 +185,7 @@ Friend Class SYSEarth
         Else
             ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("S")
         End If
-        ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Format(CDbl(Txt_sou(1).Text), "##0.00"))
+        ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Format(Val(Txt_sou(1).Text), "##0.00"))
         ListView1.Items.Item(ListView1.Items.Count - 1).Tag = li.Tag
 
         ListView1.ListViewItemSorter = New ListViewItemComparer(2)
@@ -271,7 +271,7 @@ Friend Class SYSEarth
 
 
     Private Sub Txt_sou_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Txt_sou.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         Dim Index As Short = Txt_sou.GetIndex(eventSender)
 
         ' Only the weight box is filtered. It accepts backspace, digits and ".", and the layer
