@@ -103,35 +103,41 @@ Friend Class Sys1Dlg
             TxtS1(1).Focus()
             Exit Sub
         End If
-        If CDbl(TxtS1(2).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(2).Text) OrElse CDbl(TxtS1(2).Text) <= 0 Then
             MsgBox("「引張強度」を正しく入力して下さい。")
             TxtS1(2).Focus()
             Exit Sub
         End If
-        If CDbl(TxtS1(3).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(3).Text) OrElse CDbl(TxtS1(3).Text) <= 0 Then
             MsgBox("「降伏点応力度」を正しく入力して下さい。")
             Exit Sub
         End If
-        If CDbl(TxtS1(4).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(4).Text) OrElse CDbl(TxtS1(4).Text) <= 0 Then
             MsgBox("「許容引張応力度(ﾌﾟﾚｽﾄﾚｯｼﾝｸﾞ中)」を正しく入力して下さい。")
             Exit Sub
         End If
-        If CDbl(TxtS1(5).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(5).Text) OrElse CDbl(TxtS1(5).Text) <= 0 Then
             MsgBox("「許容引張応力度(ﾌﾟﾚｽﾄﾚｯｼﾝｸﾞ直後)」を正しく入力して下さい。")
             Exit Sub
         End If
-        If CDbl(TxtS1(6).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(6).Text) OrElse CDbl(TxtS1(6).Text) <= 0 Then
             MsgBox("「許容引張応力度(使用状態)」を正しく入力して下さい。")
             Exit Sub
         End If
         ' Diameter and area are required only for types without "丸棒". Those types use the separate
         ' diameter table instead.
         If InStr(TxtS1(0).Text, "丸棒") = 0 Then
-            If CDbl(TxtS1(7).Text) <= 0 Then
+            TxtS1(7).Visible = True
+            TxtS1(8).Visible = True
+            LblA(2).Visible = True
+            LblA(3).Visible = True
+            LblA(13).Visible = True
+            LblA(4).Visible = True
+            If Not IsNumeric(TxtS1(7).Text) OrElse CDbl(TxtS1(7).Text) <= 0 Then
                 MsgBox("「径」を正しく入力して下さい。")
                 Exit Sub
             End If
-            If CDbl(TxtS1(8).Text) <= 0 Then
+            If Not IsNumeric(TxtS1(8).Text) OrElse CDbl(TxtS1(8).Text) <= 0 Then
                 MsgBox("「ＡＰ」を正しく入力して下さい。")
                 Exit Sub
             End If
@@ -177,7 +183,7 @@ Friend Class Sys1Dlg
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         ' A Young's modulus of zero or less stops 設定 before anything is written back.
-        If CDbl(TxtS1(9).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(9).Text) OrElse CDbl(TxtS1(9).Text) <= 0 Then
             MsgBox("「ヤング係数」を正しく入力して下さい。")
             Exit Sub
         End If
@@ -217,32 +223,38 @@ Friend Class Sys1Dlg
             MsgBox("「記号」を正しく入力して下さい。")
             Exit Sub
         End If
-        If CDbl(TxtS1(2).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(2).Text) OrElse CDbl(TxtS1(2).Text) <= 0 Then
             MsgBox("「引張強度」を正しく入力して下さい。")
             Exit Sub
         End If
-        If CDbl(TxtS1(3).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(3).Text) OrElse CDbl(TxtS1(3).Text) <= 0 Then
             MsgBox("「降伏点応力度」を正しく入力して下さい。")
             Exit Sub
         End If
-        If CDbl(TxtS1(4).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(4).Text) OrElse CDbl(TxtS1(4).Text) <= 0 Then
             MsgBox("「許容引張応力度(ﾌﾟﾚｽﾄﾚｯｼﾝｸﾞ中)」を正しく入力して下さい。")
             Exit Sub
         End If
-        If CDbl(TxtS1(5).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(5).Text) OrElse CDbl(TxtS1(5).Text) <= 0 Then
             MsgBox("「許容引張応力度(ﾌﾟﾚｽﾄﾚｯｼﾝｸﾞ直後)」を正しく入力して下さい。")
             Exit Sub
         End If
-        If CDbl(TxtS1(6).Text) <= 0 Then
+        If Not IsNumeric(TxtS1(6).Text) OrElse CDbl(TxtS1(6).Text) <= 0 Then
             MsgBox("「許容引張応力度(使用状態)」を正しく入力して下さい。")
             Exit Sub
         End If
         If InStr(TxtS1(0).Text, "丸棒") = 0 Then
-            If CDbl(TxtS1(7).Text) <= 0 Then
+            TxtS1(7).Visible = True
+            TxtS1(8).Visible = True
+            LblA(2).Visible = True
+            LblA(3).Visible = True
+            LblA(13).Visible = True
+            LblA(4).Visible = True
+            If Not IsNumeric(TxtS1(7).Text) OrElse CDbl(TxtS1(7).Text) <= 0 Then
                 MsgBox("「径」を正しく入力して下さい。")
                 Exit Sub
             End If
-            If CDbl(TxtS1(8).Text) <= 0 Then
+            If Not IsNumeric(TxtS1(8).Text) OrElse CDbl(TxtS1(8).Text) <= 0 Then
                 MsgBox("「ＡＰ」を正しく入力して下さい。")
                 Exit Sub
             End If
