@@ -169,10 +169,10 @@ Friend Class 液状化SYSEarth
 				ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("S")
 			End If
 			
-            ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Format(CDbl(Txt_sou(1).Text), "##0.00"))
-            ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Format(CDbl(Txt_sou(2).Text), "##0.00"))
-			ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Space(4 - Len(Format(CDbl(Txt_sou(3).Text), "#0.0"))) & Format(CDbl(Txt_sou(3).Text), "#0.0"))
-            ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Format(CDbl(Txt_sou(4).Text), "#0.000"))
+            ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Format(Val(Txt_sou(1).Text), "##0.00"))
+            ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Format(Val(Txt_sou(2).Text), "##0.00"))
+			ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Space(4 - Len(Format(Val(Txt_sou(3).Text), "#0.0"))) & Format(Val(Txt_sou(3).Text), "#0.0"))
+            ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(Format(Val(Txt_sou(4).Text), "#0.000"))
 			
 			ListView1.ListViewItemSorter = New ListViewItemComparer(2)
 			ListView1.ListViewItemSorter = Nothing
