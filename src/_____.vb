@@ -93,6 +93,7 @@ Partial Friend Class 土質柱状図
                 If C_data(i).Skbun <> Trim(txt層区分(i).Text) Then
                     If txt層区分(i).Text = "" Then
                         MsgBox("層区分を正しく入力して下さい。")
+                        If Flag = 1 Then Calcflag = 0
                         Exit Sub
                     Else
                         C_data(i).Skbun = Trim(txt層区分(i).Text)
@@ -102,6 +103,7 @@ Partial Friend Class 土質柱状図
                 If C_data(i).SC <> Trim(txt記号(i).Text) Then
                     If txt記号(i).Text = "" Then
                         MsgBox("層記号を正しく入力して下さい。")
+                        If Flag = 1 Then Calcflag = 0
                         Exit Sub
                     Else
                         C_data(i).SC = Trim(txt記号(i).Text)
@@ -170,6 +172,7 @@ Partial Friend Class 土質柱状図
         ' エラー時のジャンプ先
 
 Err_:
+        If Flag = 1 Then Calcflag = 0
         MsgBox("入力データが不正です。", MsgBoxStyle.Critical)
 
     End Sub
@@ -306,7 +309,7 @@ Err_:
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Dim Index As Short = txtγ1.GetIndex(eventSender)
-        If (KeyCode = System.Windows.Forms.Keys.Enter Or KeyCode = System.Windows.Forms.Keys.Separator) AndAlso Val(txtγ1(Index).Text) > 0 Then
+        If (KeyCode = System.Windows.Forms.Keys.Enter Or KeyCode = System.Windows.Forms.Keys.Separator) AndAlso IsNumeric(txtγ1(Index).Text) AndAlso Val(txtγ1(Index).Text) > 0 Then
             txtγ1(Index).Text = Format(CSng(txtγ1(Index).Text), "##0.0")
             txtN値(Index).Focus()
         End If
