@@ -72,7 +72,7 @@ Partial Friend Class 土質柱状図液状化
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
 		' Any CShort or CDbl failure on empty or non-numeric text lands in ErrHD, and the form
 		' stays open. Fields assigned before the failing one keep their new values, and Calcflag
-		' is not cleared on that path.
+		' is cleared if any of them changed.
 		On Error GoTo ErrHD
 		
 		Dim i As Short
@@ -150,6 +150,7 @@ Partial Friend Class 土質柱状図液状化
 		Me.Close()
 		Exit Sub
 ErrHD: 
+		If Dataflag = 1 Then Calcflag = 0
 		MsgBox("入力データが不正です。", MsgBoxStyle.Critical)
 	End Sub
 	
@@ -305,9 +306,11 @@ ErrHD:
 	
 	Private Sub Txt10_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt10.Leave
 		Dim Index As Short = Txt10.GetIndex(sender)
-		' Reformats on every exit, so the display form is what cmdOK_Click later compares with the
-		' stored value.
-		Txt10(Index).Text = Format(CDbl(Txt10(Index).Text), "0.000")
+		' Reformats on every exit with a numeric value, so the display form is what cmdOK_Click
+		' later compares with the stored value.
+		If IsNumeric(Txt10(Index).Text) Then
+			Txt10(Index).Text = Format(CDbl(Txt10(Index).Text), "0.000")
+		End If
 	End Sub
 	
 	Private Sub txtN値_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtN値.Enter
@@ -358,7 +361,7 @@ ErrHD:
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = txtγ1.GetIndex(eventSender)
-		If (KeyCode = 13 Or KeyCode = &H6CS) And Val(txtγ1(Index).Text) > 0 Then
+		If (KeyCode = 13 Or KeyCode = &H6CS) And Val(txtγ1(Index).Text) > 0 And IsNumeric(txtγ1(Index).Text) Then
 			txtγ1(Index).Text = Format(CSng(txtγ1(Index).Text), "##0.0")
 			' Proposes γ2 as γ1 plus 2 and overwrites whatever was there, e.g. 18.0 gives 20.0. A
 			' different γ2 has to be typed after γ1.
@@ -386,7 +389,9 @@ ErrHD:
 	
 	Private Sub txtγ1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtγ1.Leave
 		Dim Index As Short = txtγ1.GetIndex(sender)
-		txtγ1(Index).Text = Format(CDbl(txtγ1(Index).Text), "##0.0")
+		If IsNumeric(txtγ1(Index).Text) Then
+			txtγ1(Index).Text = Format(CDbl(txtγ1(Index).Text), "##0.0")
+		End If
 	End Sub
 	
 	Private Sub txtγ2_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtγ2.Enter
@@ -399,7 +404,7 @@ ErrHD:
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = txtγ2.GetIndex(eventSender)
-		If (KeyCode = 13 Or KeyCode = &H6CS) And Val(txtγ2(Index).Text) > 0 Then
+		If (KeyCode = 13 Or KeyCode = &H6CS) And Val(txtγ2(Index).Text) > 0 And IsNumeric(txtγ2(Index).Text) Then
 			txtγ2(Index).Text = Format(CSng(txtγ2(Index).Text), "##0.0")
 			' γ3 is γ2 minus 9, as in the class selection, e.g. 20.0 gives 11.0. It replaces any
 			' earlier γ3.
@@ -427,7 +432,9 @@ ErrHD:
 	
 	Private Sub txtγ2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtγ2.Leave
 		Dim Index As Short = txtγ2.GetIndex(sender)
-		txtγ2(Index).Text = Format(CDbl(txtγ2(Index).Text), "##0.0")
+		If IsNumeric(txtγ2(Index).Text) Then
+			txtγ2(Index).Text = Format(CDbl(txtγ2(Index).Text), "##0.0")
+		End If
 	End Sub
 	
 	Private Sub txtγ3_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtγ3.Enter
@@ -440,7 +447,7 @@ ErrHD:
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = txtγ3.GetIndex(eventSender)
-		If (KeyCode = 13 Or KeyCode = &H6CS) And Val(txtγ3(Index).Text) > 0 Then
+		If (KeyCode = 13 Or KeyCode = &H6CS) And Val(txtγ3(Index).Text) > 0 And IsNumeric(txtγ3(Index).Text) Then
 			txtγ3(Index).Text = Format(CSng(txtγ3(Index).Text), "##0.0")
 			txtN値(Index).Focus()
 		End If
@@ -461,7 +468,9 @@ ErrHD:
 	
 	Private Sub txtγ3_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtγ3.Leave
 		Dim Index As Short = txtγ3.GetIndex(sender)
-		txtγ3(Index).Text = Format(CDbl(txtγ3(Index).Text), "##0.0")
+		If IsNumeric(txtγ3(Index).Text) Then
+			txtγ3(Index).Text = Format(CDbl(txtγ3(Index).Text), "##0.0")
+		End If
 	End Sub
 	
 	Private Sub txt記号_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt記号.Enter
@@ -508,7 +517,7 @@ ErrHD:
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = txt細粒.GetIndex(eventSender)
-		If (KeyCode = 13 Or KeyCode = &H6CS) And Val(txt細粒(Index).Text) >= 0 Then
+		If (KeyCode = 13 Or KeyCode = &H6CS) And Val(txt細粒(Index).Text) >= 0 And IsNumeric(txt細粒(Index).Text) Then
 			txt細粒(Index).Text = Format(CSng(txt細粒(Index).Text), "##0")
 			Txt平均(Index).Focus()
 		End If
@@ -583,7 +592,9 @@ ErrHD:
 	
 	Private Sub txt層厚_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt層厚.Leave
 		Dim Index As Short = txt層厚.GetIndex(sender)
-		txt層厚(Index).Text = Format(CDbl(txt層厚(Index).Text), "#0.00")
+		If IsNumeric(txt層厚(Index).Text) Then
+			txt層厚(Index).Text = Format(CDbl(txt層厚(Index).Text), "#0.00")
+		End If
 	End Sub
 	
 	Private Sub txt層数_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt層数.Enter
