@@ -340,7 +340,7 @@ Partial Module basPrintPC
                 Call SetTextToBookmark(strSection, strVal)
 
                 '画像設定
-                objPage2.Application.ActiveWindow.View.ShowFieldCodes = True
+                objPage2.Application.ActiveWindow.View.ShowFieldCodes = False
                 ' All four edges are reassigned before each drawing, so nothing from the earlier
                 ' drawing carries over through drwL.
                 drwL.Left = objPage2.LeftMargin
@@ -348,6 +348,7 @@ Partial Module basPrintPC
                 drwL.Top = 100
                 drwL.bottom = objPage2.PageHeight - objPage2.BottomMargin
                 Call DrawLiquidResult("S1111_Image02", drwL, 1)
+                objPage2.Application.ActiveWindow.View.ShowFieldCodes = True
 
             End If
             objPage2 = Nothing
