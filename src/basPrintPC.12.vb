@@ -481,19 +481,19 @@ Partial Module basPrintPC
                 End If
 
                 For i = 1 To 20
-                    ' This table reads C_data and δsmax_s from index i, not i - 1, and writes rows
+                    ' This table reads C_data and δsmax_s from index i - 1 and writes rows
                     ' 21–40.
-                    If C_data(i).FL(0) <= 1 And C_data(i).FL(0) > 0 Then
+                    If C_data(i - 1).FL(0) <= 1 And C_data(i - 1).FL(0) > 0 Then
                         strItemName = "S1202_Sindo" & Format(20 + i, "00")
-                        buf1 = FormatNumber(C_data(i).Depth, "#,##0.000")
+                        buf1 = FormatNumber(C_data(i - 1).Depth, "#,##0.000")
                         Call SetTextToBookmark(strItemName, buf1) ' 深度
 
                         strItemName = "S1202_Souatu" & Format(20 + i, "00")
-                        buf1 = FormatNumber(C_data(i).h, "#,##0.000")
+                        buf1 = FormatNumber(C_data(i - 1).h, "#,##0.000")
                         Call SetTextToBookmark(strItemName, buf1) ' 層厚
 
                         strItemName = "S1202_Chinka" & Format(20 + i, "00")
-                        buf1 = FormatNumber(Jisin_Renamed(0).δsmax_s(0, i), "#,##0.000")
+                        buf1 = FormatNumber(Jisin_Renamed(0).δsmax_s(1, i - 1), "#,##0.000")
                         Call SetTextToBookmark(strItemName, buf1) ' 沈下量
                     Else
                         iOVER = i
@@ -529,17 +529,17 @@ Partial Module basPrintPC
 
                 If LevelFlag = 2 Then
                     For i = 1 To 20
-                        If C_data(i).FL(1) <= 1 And C_data(i).FL(1) > 0 Then
+                        If C_data(i - 1).FL(1) <= 1 And C_data(i - 1).FL(1) > 0 Then
                             strItemName = "S1202_Sindo" & Format(60 + i, "00")
-                            buf1 = FormatNumber(C_data(i).Depth, "#,##0.000")
+                            buf1 = FormatNumber(C_data(i - 1).Depth, "#,##0.000")
                             Call SetTextToBookmark(strItemName, buf1) ' 深度
 
                             strItemName = "S1202_Souatu" & Format(60 + i, "00")
-                            buf1 = FormatNumber(C_data(i).h, "#,##0.000")
+                            buf1 = FormatNumber(C_data(i - 1).h, "#,##0.000")
                             Call SetTextToBookmark(strItemName, buf1) ' 層厚
 
                             strItemName = "S1202_Chinka" & Format(60 + i, "00")
-                            buf1 = FormatNumber(Jisin_Renamed(1).δsmax_s(1, i), "#,##0.000")
+                            buf1 = FormatNumber(Jisin_Renamed(1).δsmax_s(1, i - 1), "#,##0.000")
                             Call SetTextToBookmark(strItemName, buf1) ' 沈下量
                         Else
                             iOVER = i
