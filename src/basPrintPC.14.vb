@@ -208,13 +208,13 @@ Partial Module basPrintPC
 
                 Else
                     ' For N = 5: kigo_a(0) = 2 and kigo_a(1) = 1. The ascending loop does not run
-                    ' and the descending loop adds tan(1×θ + θ/2).
+                    ' and the descending loop adds tan(0×θ + θ/2).
                     tanj(0) = "eq \b\bc\{(tan\f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2)"
                     For i = 2 To kigo_a(1) + IIf(kigo_a(0) Mod 2 = 0, 0, 1)
-                        tanj(0) = tanj(0) + " + tan\b\bc\((" & i & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
+                        tanj(0) = tanj(0) + " + tan\b\bc\((" & i - 1 & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
                     Next i
                     For i = kigo_a(1) To 1 Step -1
-                        tanj(0) = tanj(0) + " + tan\b\bc\((" & i & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
+                        tanj(0) = tanj(0) + " + tan\b\bc\((" & i - 1 & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
                     Next i
                     tanj(0) = tanj(0) + ")"
 
@@ -279,13 +279,17 @@ Partial Module basPrintPC
                         p_para = IIf(kigo_a(1) + IIf(kigo_a(0) Mod 2 = 0, 0, 1) < 1, 0, tanj(0))
                         basPrintRoutines.SetTextToBookmark(p_target, p_para)
 
+                        p_target = "S1502_δa11_Sub"
+                        p_para = ""
+                        basPrintRoutines.SetTextToBookmark(p_target, p_para)
+
                     Else
                         ' When the ascending bound is below 1, no continuation term exists, so
                         ' S1502_δa11_Sub is blanked.
                         If kigo_a(1) + IIf(kigo_a(0) Mod 2 = 0, 0, 1) < 1 Then
                             tanj(0) = "eq \b\bc\{(tan\f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2)"
                             For i = 2 To kigo_a(1) + IIf(kigo_a(0) Mod 2 = 0, 0, 1)
-                                tanj(0) = tanj(0) + " + tan\b\bc\((" & i & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
+                                tanj(0) = tanj(0) + " + tan\b\bc\((" & i - 1 & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
                             Next i
                             tanj(0) = tanj(0) + ")"
 
@@ -302,7 +306,7 @@ Partial Module basPrintPC
                             ' and the terms descending from kigo_a(1).
                             tanj(0) = "eq \b\lc\{(tan\f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2)"
                             For i = 2 To kigo_a(1) + IIf(kigo_a(0) Mod 2 = 0, 0, 1)
-                                tanj(0) = tanj(0) + " + tan\b\bc\((" & i & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
+                                tanj(0) = tanj(0) + " + tan\b\bc\((" & i - 1 & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
                             Next i
                             tanj(0) = tanj(0) + ")"
 
@@ -311,9 +315,9 @@ Partial Module basPrintPC
                             basPrintRoutines.SetFieldToBookmark(p_target, p_para)
 
                             ' Starts with " + " because it continues the δa08 line.
-                            tanj(0) = "eq \b\rc\}( + tan\b\bc\((" & kigo_a(1) & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
+                            tanj(0) = "eq \b\rc\}( + tan\b\bc\((" & kigo_a(1) - 1 & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
                             For i = kigo_a(1) - 1 To 1 Step -1
-                                tanj(0) = tanj(0) + " + tan\b\bc\((" & i & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
+                                tanj(0) = tanj(0) + " + tan\b\bc\((" & i - 1 & "×" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & " + \f(" & Format(Jisin_Renamed(1).T_a(1), "0.000;(-0.000)") & ",2))"
                             Next i
                             tanj(0) = tanj(0) + ")"
 
