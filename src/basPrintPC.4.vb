@@ -420,8 +420,8 @@ Partial Module basPrintPC
             ' single point in the page centre.
             If C_Size.Bo > 0 And C_Size.Ho > 0 Then
                 '縦断面図の高さを取得
-                Do While Not (LPoint(0) <= .RightMargin _
-                          Or LPoint(1) >= .PageWidth - .LeftMargin _
+                Do While Not (LPoint(0) <= .LeftMargin _
+                          Or LPoint(1) >= .PageWidth - .RightMargin _
                           Or LPoint(2) >= .PageHeight - .BottomMargin)
                     ' Coarse pass in steps of 10. LPoint(0) is the left edge less 100 for the
                     ' origin label. LPoint(1) is the right edge plus 5, one 20 pt lane per Y
@@ -440,8 +440,8 @@ Partial Module basPrintPC
                 LPoint(2) = 200 + C_Size.Ho * New_Page + 5 + SpS(0).Pc_Cnt * 20 + 54 + 10
 
                 '0.1mまで戻して確認
-                Do While Not (LPoint(0) <= .RightMargin _
-                          Or LPoint(1) >= .PageWidth - .LeftMargin _
+                Do While Not (LPoint(0) <= .LeftMargin _
+                          Or LPoint(1) >= .PageWidth - .RightMargin _
                           Or LPoint(2) >= .PageHeight - .BottomMargin)
                     ' Fine pass in steps of 1 from that scale. For example, a first overflow at 80
                     ' falls back to 70; if 76 then overflows, the final New_Page is 75.
