@@ -5,11 +5,14 @@ Option Explicit On
 ''' <summary>
 ''' Dialog that reads and writes the shared check flags (LevelFlag, LiquidFlag, KyokuFlag, KozoFlag,
 ''' ManFlag, RyudoFlag, TibanFlag, TugiteType and others). Several CheckedChanged handlers write
-''' LevelFlag and LiquidFlag as soon as an option changes, so closing without 設定 does not restore
-''' them.
+''' LevelFlag and LiquidFlag as soon as an option changes. Cancel restores them, but closing the
+''' window by other means does not.
 ''' </summary>
 Friend Class joken0DLg
 	Inherits System.Windows.Forms.Form
+	
+	Private SavedLevelFlag As Short
+	Private SavedLiquidFlag As Short
 	
 	
 	Private Sub cboL2_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboL2.SelectedIndexChanged
@@ -43,6 +46,8 @@ Friend Class joken0DLg
 	
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+		LevelFlag = SavedLevelFlag
+		LiquidFlag = SavedLiquidFlag
 		Me.Close()
 	End Sub
 	
@@ -89,7 +94,7 @@ Friend Class joken0DLg
 					MsgBox(PP, MsgBoxStyle.OkOnly, "Message")
                     Exit Sub
                 End If
-				If LiquidFlag = 0 Then
+				If SavedLiquidFlag = 0 Then
 					Calcflag = 0
 					Jflag(1) = 0
 					Jflag(2) = 0
@@ -258,6 +263,8 @@ Friend Class joken0DLg
 			Opt_lvl(0).Checked = True
 			Opt_lvl(1).Checked = False
 		End If
+		SavedLevelFlag = LevelFlag
+		SavedLiquidFlag = LiquidFlag
 		
 		If P_Size.Kozo = 2 Then
 			Opt_kata(0).Checked = False
@@ -353,6 +360,7 @@ Friend Class joken0DLg
 				RyudoFlag = 0
 				TibanFlag = 0
 				ManFlag = 0
+				SavedLiquidFlag = 0
 				
 				Cursor.Current = System.Windows.Forms.Cursors.Default
 				Exit Sub
