@@ -327,8 +327,8 @@ Friend Class joken1DLg
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim Index As Short = TxtEarth.GetIndex(eventSender)
 
-        ' Enter moves focus along the input order. When the next box is hidden, focus jumps two
-        ' boxes ahead.
+        ' Enter moves focus along the input order. When the next box is hidden, focus goes to
+        ' the Ts combo.
         If KeyCode = System.Windows.Forms.Keys.Enter Or KeyCode = System.Windows.Forms.Keys.Separator Then
             If Index = 0 Then
                 If optW(0).Checked = True Then
@@ -356,7 +356,7 @@ Friend Class joken1DLg
                 If TxtEarth(Index + 1).Visible = True Then
                     TxtEarth(Index + 1).Focus()
                 Else
-                    TxtEarth(Index + 2).Focus()
+                    cboTs.Focus()
                 End If
             End If
         End If
