@@ -60,6 +60,7 @@ Friend Class koujiDlg
 	Private Sub Txtkouji_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Txtkouji.Enter
         Dim Index As Short
         Index = Txtkouji.GetIndex(eventSender)
+        Txtkouji(Index).SelectionStart = 0
         Txtkouji(Index).SelectionLength = Len(Txtkouji(Index).Text)
 
     End Sub
