@@ -479,7 +479,7 @@ Module liquidbas
             l = k
             For j = i + 1 To Zai.Nc - 1
                 k = DataFcvt((Zai.Rlen / (Zai.Tugite - C_Size.L * j)), 0, 9) + 1 '(x軸上  例１）
-                If k <> l Or j = Zai.Nc Then
+                If k <> l Or j = Zai.Nc - 1 Then
                     i = j
                     Exit For
                 End If
@@ -560,9 +560,9 @@ Module liquidbas
         End If
         If Liquidlist(1) = 1 Then
             Jisin_Renamed(level).δsmax(1) = 0
-            ' Indices 1 to 20 are fixed regardless of So_cnt, so C_data needs at least 21 entries.
+            ' All layers from 0 to So_cnt - 1 are checked.
             ' Layers with FL=-1 are excluded by the > 0 test.
-            For i = 1 To 20
+            For i = 0 To So_cnt - 1
                 If C_data(i).FL(level) <= 1 And C_data(i).FL(level) > 0 Then
                     Jisin_Renamed(level).δsmax_s(1, i) = C_data(i).h * 0.05
                     Jisin_Renamed(level).δsmax(1) = Jisin_Renamed(level).δsmax(1) + C_data(i).h * 0.05
