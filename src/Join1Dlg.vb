@@ -402,7 +402,7 @@ MsgBoxDisp:
     End Sub
 
     Private Sub TxtB_s_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TxtB_s.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         ' Allows only backspace, digits and '.', and every other key is swallowed. Repeated dots
         ' are not blocked, and Val reads up to the second one.
         If KeyAscii = 8 Or (KeyAscii >= 48 And KeyAscii <= 57) Or KeyAscii = 46 Then
@@ -451,7 +451,7 @@ MsgBoxDisp:
     End Sub
 
     Private Sub txtLp_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtLp.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         If KeyAscii = 8 Or (KeyAscii >= 48 And KeyAscii <= 57) Or KeyAscii = 46 Then
         Else
             KeyAscii = 0
@@ -492,7 +492,7 @@ MsgBoxDisp:
     End Sub
 
     Private Sub TxtSpe_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TxtSpe.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         Dim Index As Short = TxtSpe.GetIndex(eventSender)
 
         If KeyAscii = 8 Or (KeyAscii >= 48 And KeyAscii <= 57) Or KeyAscii = 46 Then
@@ -554,7 +554,7 @@ MsgBoxDisp:
     End Sub
 
     Private Sub txtSpi_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtSpi.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         Dim Index As Short = txtSpi.GetIndex(eventSender)
 
         If KeyAscii = 8 Or (KeyAscii >= 48 And KeyAscii <= 57) Or KeyAscii = 46 Then

@@ -607,7 +607,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Txt_xy_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Txt_xy.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim index As Short = Txt_xy.GetIndex(eventSender)
 		
 		' Only backspace, digits and the period get through, so minus signs and letters cannot be

@@ -149,7 +149,7 @@ Partial Friend Class Joken2Dlg
 	
 	
 	Private Sub TxtSize_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TxtSize.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short
 		Index = TxtSize.GetIndex(eventSender)
 		' Only backspace and digits get through, so size entries are whole numbers with no decimal
@@ -269,7 +269,7 @@ Partial Friend Class Joken2Dlg
 	
 	
 	Private Sub TxtZai_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TxtZai.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short
 		Index = TxtZai.GetIndex(eventSender)
 		' Unlike the size boxes, these accept a decimal point (46), so fractional values can be

@@ -282,7 +282,7 @@ Err_Msg:
 
     Private Sub Txtliquid_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Txtliquid.KeyPress
         Dim index As Short = Txtliquid.GetIndex(eventSender)
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         ' Only backspace, digits and '.' get through. Minus signs cannot be typed, but pasted text
         ' bypasses this filter and is checked in TextChanged.
         If KeyAscii = 8 Or (KeyAscii >= 48 And KeyAscii <= 57) Or KeyAscii = 46 Then

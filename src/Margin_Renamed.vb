@@ -89,7 +89,7 @@ Friend Class Margin_Renamed
 	End Sub
 
 	Private Sub txtLM_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtLM.KeyPress
-		Dim KeyChar As Short = Asc(eventArgs.KeyChar)
+		Dim KeyChar As Integer = Asc(eventArgs.KeyChar)
 		'入力判別
 		If KeyChar < Asc(CStr(0)) Or KeyChar > Asc(CStr(9)) Then
 			If KeyChar <> 8 Then
@@ -122,7 +122,7 @@ Friend Class Margin_Renamed
 	End Sub
 
 	Private Sub txtTM_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtTM.KeyPress
-		Dim KeyChar As Short = Asc(eventArgs.KeyChar)
+		Dim KeyChar As Integer = Asc(eventArgs.KeyChar)
 		'入力判別
 		If KeyChar < Asc(CStr(0)) Or KeyChar > Asc(CStr(9)) Then
 			If KeyChar <> 8 Then

@@ -1022,7 +1022,7 @@ Friend Class Prtimage
     End Sub
 
     Private Sub TxtPage_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TxtPage.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         ' Codes up to 8, backspace among them, pass through. Any other character except a digit or
         ' "-" is dropped. With MaxLength 2 the box holds at most -9 to 99.
         If KeyAscii > 8 Then

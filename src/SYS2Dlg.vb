@@ -119,7 +119,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub TxtS2_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TxtS2.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short = TxtS2.GetIndex(eventSender)
 		
 		' Only backspace, period and digits pass, so a minus sign cannot be typed.

@@ -388,7 +388,7 @@ Friend Class Sys1Dlg
 
     'UPGRADE_WARNING: イベント TxtS1.KeyPress の処理方法が変わりました。'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"' をクリックしてください。
     Private Sub TxtS1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TxtS1.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         Dim Index As Short = TxtS1.GetIndex(eventSender)
         ' Boxes 2 to 9 are numeric and accept only backspace, digits, '.' and '-'. Boxes 0 and 1
         ' take free text.

@@ -118,7 +118,7 @@ Friend Class Sys_Kei
     End Sub
 
     Private Sub TxtKei_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TxtKei.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         ' Both boxes are numeric and accept only backspace, digits, '.' and '-', as in Sys1Dlg.
         If KeyAscii = 8 Or (KeyAscii >= 48 And KeyAscii <= 57) Or KeyAscii = 46 Or KeyAscii = 45 Then 'OK 全角入力不可
             'OK

@@ -255,7 +255,7 @@ Friend Class 液状化SYSEarth
 	
 	Private Sub Txt_sou_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Txt_sou.KeyPress
         Dim index As Short = Txt_sou.GetIndex(eventSender)
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		' Only the name box (index 0) takes any key. The number boxes accept only digits, the
 		' period and backspace.
 		If index > 0 Then

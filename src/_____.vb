@@ -283,7 +283,7 @@ Err_:
     End Sub
 
     Private Sub txtN値_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtN値.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 
         Dim Index As Short = txtN値.GetIndex(eventSender)
         ' Accepts only backspace (8) and the digits 0 to 9 (48 to 57); any other key becomes
@@ -316,7 +316,7 @@ Err_:
     End Sub
 
     Private Sub txtγ1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtγ1.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 
         Dim Index As Short = txtγ1.GetIndex(eventSender)
         ' Also accepts the period (46), so decimals can be typed; more than one period is not
@@ -411,7 +411,7 @@ Err_:
     End Sub
 
     Private Sub txt層厚_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt層厚.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 
         Dim Index As Short = txt層厚.GetIndex(eventSender)
         If KeyAscii = 8 Or (KeyAscii >= 48 And KeyAscii <= 57) Or KeyAscii = 46 Then
@@ -479,7 +479,7 @@ Err_:
     End Sub
 
     Private Sub txt層数_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt層数.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 
         If KeyAscii = 8 Or (KeyAscii >= 48 And KeyAscii <= 57) Then
             '整数

@@ -290,7 +290,7 @@ ErrHD:
 	End Sub
 	
 	Private Sub Txt10_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Txt10.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short = Txt10.GetIndex(eventSender)
 		' Allows only Backspace (8), digits (48 to 57) and the decimal point (46). Any other key
 		' is replaced by Chr(0) and marked handled, so it never reaches the box.
@@ -337,7 +337,7 @@ ErrHD:
 	End Sub
 	
 	Private Sub txtN値_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtN値.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short = txtN値.GetIndex(eventSender)
 		' N is a whole number, so the decimal point is not accepted here, matching CShort in
 		' cmdOK_Click.
@@ -375,7 +375,7 @@ ErrHD:
 	End Sub
 	
 	Private Sub txtγ1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtγ1.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short = txtγ1.GetIndex(eventSender)
 		If (KeyAscii = 8) Or (48 <= KeyAscii And 57 >= KeyAscii) Or (KeyAscii = 46) Then
 		Else 
@@ -418,7 +418,7 @@ ErrHD:
 	End Sub
 	
 	Private Sub txtγ2_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtγ2.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short = txtγ2.GetIndex(eventSender)
 		If (KeyAscii = 8) Or (48 <= KeyAscii And 57 >= KeyAscii) Or (KeyAscii = 46) Then
 		Else 
@@ -454,7 +454,7 @@ ErrHD:
 	End Sub
 	
 	Private Sub txtγ3_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtγ3.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short = txtγ3.GetIndex(eventSender)
 		If (KeyAscii = 8) Or (48 <= KeyAscii And 57 >= KeyAscii) Or (KeyAscii = 46) Then
 		Else 
@@ -524,7 +524,7 @@ ErrHD:
 	End Sub
 	
 	Private Sub txt細粒_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt細粒.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short = txt細粒.GetIndex(eventSender)
 		If (KeyAscii = 8) Or (48 <= KeyAscii And 57 >= KeyAscii) Or (KeyAscii = 46) Then
 		Else 
@@ -578,7 +578,7 @@ ErrHD:
 	End Sub
 	
 	Private Sub txt層厚_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt層厚.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 		Dim Index As Short = txt層厚.GetIndex(eventSender)
 		If (KeyAscii = 8) Or (48 <= KeyAscii And 57 >= KeyAscii) Or (KeyAscii = 46) Then
 		Else 

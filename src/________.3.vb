@@ -87,7 +87,7 @@ Partial Friend Class 土質柱状図液状化
 	'UPGRADE_WARNING: イベント txt層数.KeyPress は Microsoft.VisualBasic.Compatibility.VB6.BaseForm に格上げできます。 詳細は、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"' をクリックしてください。
 	Private Sub txt層数_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt層数.KeyPress
 		
-        Dim KeyAscii As Short
+        Dim KeyAscii As Integer
 
         KeyAscii = Asc(eventArgs.KeyChar)
         ' Only backspace (8) and the digits 0 to 9 get through. Any other key becomes 0 and is
@@ -138,7 +138,7 @@ Partial Friend Class 土質柱状図液状化
 	'UPGRADE_WARNING: イベント Txt平均.KeyPress は Microsoft.VisualBasic.Compatibility.VB6.BaseForm に格上げできます。 詳細は、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"' をクリックしてください。
 	Private Sub Txt平均_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Txt平均.KeyPress
 		
-		Dim KeyAscii As Short
+		Dim KeyAscii As Integer
         Dim Index As Short = Txt平均.GetIndex(eventSender)
 
         KeyAscii = Asc(eventArgs.KeyChar)

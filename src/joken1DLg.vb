@@ -362,7 +362,7 @@ Friend Class joken1DLg
         End If
     End Sub
     Private Sub TxtEarth_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TxtEarth.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         Dim Index As Short = TxtEarth.GetIndex(eventSender)
         ' Only backspace (8), digits (48 to 57) and the period (46) pass. A minus sign cannot be
         ' typed, but repeated periods can; "1.2.3" fails IsNumeric in TextChanged.
@@ -414,7 +414,7 @@ Friend Class joken1DLg
         End If
     End Sub
     Private Sub cboTs_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboTs.KeyPress
-        Dim KeyAscii As Short = Asc(e.KeyChar)
+        Dim KeyAscii As Integer = Asc(e.KeyChar)
 
         If KeyAscii = 8 Or (48 <= KeyAscii And 57 >= KeyAscii) Or 46 = KeyAscii Then
         Else
