@@ -335,5 +335,6 @@ Partial Module Print00
                 b = "  " : Lprint(imgPrt, b, drwFont11, 17.7)
             End If
         End With
+        g.Dispose()
     End Sub
 End Module

@@ -26,6 +26,7 @@ Partial Module Print00
         g.DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
         'y座標を移動する
         CurrentY += img.Height + Define.Prt.unit * 0.8
+        img.Dispose()
         g = Nothing
     End Sub
 
@@ -47,6 +48,7 @@ Partial Module Print00
         g.DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
         'y座標を移動する
         CurrentY += img.Height + Define.Prt.unit * 0.8
+        img.Dispose()
         g = Nothing
     End Sub
 End Module

@@ -45,6 +45,7 @@ Partial Module Print00
             CurrentY = CurrentY + HT * 1.2
             Lprint(imgprt, "わない。", drwFont12, 2)
         End If
+        Pen.Dispose()
     End Sub
 
     '項目(15)ﾃﾞｰﾀ設定
@@ -189,6 +190,7 @@ Partial Module Print00
         Else
             Lprint(imgprt, "となり、安全である。", drwFont12, 2.5)
         End If
+        Pen.Dispose()
 
     End Sub
 

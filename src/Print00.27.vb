@@ -179,6 +179,7 @@ Partial Module Print00
         CurrentY = CurrentY + sz.Height * 2
 
         Print_Heni_v1(imgprt)
+        drwPen.Dispose()
     End Sub
     Public Sub Print_19P_2(ByRef imgprt As String) 'pc
         Print_Heni_h1(imgprt)

@@ -167,6 +167,7 @@ Partial Module Print00
         CurrentY = CurrentY + hgt * 1
         Call Lprint(imgprt, "Ａc・ｙｃ＝Ｅp／Ｅc・{2・Ａp・(ｄ1－Ｘ)＋2・Ａp・(ｄ2－Ｘ)}", drwFont12, 3.5)
         CurrentY = CurrentY + hgt * 1.5
+        pen.Dispose()
 
     End Sub
 

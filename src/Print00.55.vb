@@ -122,6 +122,7 @@ Partial Module Print00
         Else
             Lprint(imgprt, "となり、安全である。", drwFont12, 3.5)
         End If
+        penH.Dispose()
 
     End Sub
 

@@ -154,6 +154,7 @@ Partial Module Print00
         Else
             Lprint(imgprt, "となり、安全である。", drwFont12, 3.5)
         End If
+        pn.Dispose()
 
 
     End Sub

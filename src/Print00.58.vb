@@ -129,5 +129,6 @@ Partial Module Print00
             End If
 
         End With
+        p1.Dispose()
     End Sub
 End Module

@@ -232,6 +232,7 @@ Partial Module Print00
             gr.Dispose()
 
         End With
+        foreColor.Dispose()
     End Sub
     '
     Public Sub Psisu(ByRef imgprt As String, ByRef Buf As String, ByRef pVFont As Font, ByRef sx As Double)

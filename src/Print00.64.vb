@@ -186,6 +186,7 @@ Partial Module Print00
             Call Lprint(imgprt, "となり、安全である。", drwFont12, Len2)
         End If
 
+        PenP.Dispose()
         Gr = Nothing
     End Sub
 #End Region

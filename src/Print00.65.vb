@@ -218,6 +218,7 @@ Partial Module Print00
             Lprint(imgprt, "となり、安全である。", drwFont12, 2.5)
         End If
 
+        Pen1.Dispose()
         drwGraphics = Nothing
     End Sub
 End Module

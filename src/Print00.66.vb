@@ -103,6 +103,7 @@ Partial Module Print00
             End If
 
         End With
+        penA.Dispose()
 
     End Sub
 
@@ -190,6 +191,7 @@ Partial Module Print00
 
 
         End With
+        penA.Dispose()
 
     End Sub
 
@@ -262,6 +264,7 @@ Partial Module Print00
                 Call Lprint(imgprt, "となり、安全である。", drwFont12, 2.5)
             End If
         End With
+        penA.Dispose()
 
     End Sub
 

@@ -63,9 +63,11 @@ Partial Module Print00
             ' The second diagram starts at the first one's top, so the two sit side by side.
             CurrentY = py
             CurrentX = CurrentX + img.Width + SizeWidth * 3
+            img.Dispose()
             img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\13．屈曲部02.bmp")
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
             CurrentY = CurrentY + img.Height + SizeHeight * 1
+            img.Dispose()
             Lprint(imgprt, "平面屈曲部", drwFont12, 12)
 
             CurrentX = px
@@ -75,8 +77,10 @@ Partial Module Print00
             img = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\13．屈曲部03.bmp")
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
             CurrentY = CurrentY + img.Height + SizeHeight * 1
+            img.Dispose()
             Lprint(imgprt, "鉛直屈曲部", drwFont12, 4)
         End With
+        myPen.Dispose()
     End Sub
     '------------------------------------------------------------------------------------
     '   条件付き許容値　　流動化による地盤の永久ひずみへの適応条件
@@ -186,5 +190,6 @@ Partial Module Print00
             End If
             CurrentY = CurrentY + SizeHeight * 4
         End With
+        myPen.Dispose()
     End Sub
 End Module

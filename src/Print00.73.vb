@@ -446,6 +446,7 @@ Partial Module Print00
             End If
 
         End With
+        pe.Dispose()
 
 
     End Sub

@@ -53,6 +53,7 @@ Partial Module Print00
         ' Image.FromFile throws if the template bitmap is not in the install folder.
         PGazou = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\15－3 管路に直角に流動化が生じる場合.bmp")
         img.DrawImage(PGazou, CurrentX, CurrentY, PGazou.Width, PGazou.Height)
+        PGazou.Dispose()
 
 
         ' CurrentY goes back to the heading line so the text runs beside the image, which was
@@ -92,6 +93,7 @@ Partial Module Print00
         Call Lprint(imgprt, "　δ；流動化による総変位量", drwFont12, 5.5)
         CurrentY = CurrentY + (Tate * 1.2)
         Call Lprint(imgprt, "ｕａ；可とうボックスカルバートの許容変位量", drwFont12, 5.5)
+        penDW.Dispose()
         img = Nothing
     End Sub
 
@@ -154,6 +156,7 @@ Partial Module Print00
         PGazou = ImageFromFile(My.Application.Info.DirectoryPath & "\template\IMG\14－1 構造物との取付部.bmp")
         img.DrawImage(PGazou, CurrentX, CurrentY, PGazou.Width, PGazou.Height)
         CurrentY = CurrentY + (PGazou.Height) + (Tate * 1)
+        PGazou.Dispose()
 
         ' The formula starts 7.5 Prt.unit below the image top, whatever the image height.
         CurrentY = gh1 + (7.5 * Define.Prt.unit)
@@ -183,6 +186,7 @@ Partial Module Print00
         Call Lprint(imgprt, "ｎ ；必要可とうボックスカルバート本数", drwFont12, 6): CurrentY = CurrentY + (Tate * (1.2))
         Call Lprint(imgprt, "Ｕo；取付部における許容変位量＝50mm", drwFont12, 6): CurrentY = CurrentY + (Tate * (1.2))
         Call Lprint(imgprt, "ｕa；可とうボックスカルバート１個当りの許容変位量", drwFont12, 6)
+        penDW.Dispose()
         img = Nothing
     End Sub
 

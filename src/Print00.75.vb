@@ -146,6 +146,7 @@ Partial Module Print00
             CurrentY = CurrentY - Msg_H * 0.6
             Lprint(imgprt, "＝" & DataFMT(S_data.Tg, 3, 7, 5), drwFont12, yyy)
         End With
+        PenBL.Dispose()
     End Sub
 
     Public Sub Print_Tori_2_1(ByRef imgprt As String)
@@ -287,6 +288,7 @@ Partial Module Print00
 
             Lprint(imgprt, "よって、ｎ＝" & Str(Zai.N_Man(J)) & " 個の配置とする。", drwFont12, 4)
         End With
+        PenBL.Dispose()
     End Sub
 
 End Module

@@ -138,6 +138,7 @@ Partial Module Print00
             CurrentY = CurrentY + cty3 * 2.0#
             Lprint(imgprt, "よって、ｎ＝" & VB.Str(Zai.N_Man(q)) & " 個の配置とする。", drwFont12, 4.0#)
         End With
+        drwPen.Dispose()
     End Sub
     ''' <summary>
     ''' Graph page for the joint displacement coefficients. The picture is drawn first, so the text
@@ -195,6 +196,7 @@ Partial Module Print00
             CurrentY = CurrentY + 11.3 * Prt.unit
             Lprint(imgprt, "図9-3-2 継手角変位係数ＣR（ν2= Ｌs / Ｌ）", drwFont12, 5.5)
         End With
+        drwPen.Dispose()
     End Sub
     ''' <summary>
     ''' Graph page for the reduction coefficients. It is laid out the same way as the displacement
@@ -242,6 +244,7 @@ Partial Module Print00
             CurrentY = CurrentY + 10.8# * Prt.unit
             Lprint(imgprt, "図9-2-2 継手による曲げモーメントの低減係数Ｃx2，Ｃx3（ν2= Ｌs / Ｌ）", drwFont12, 3.0#)
         End With
+        drwPen.Dispose()
     End Sub
     ''' <summary>
     ''' Only page format 0 gets a header. CurrentX and CurrentY start the body at the top of the
@@ -269,6 +272,7 @@ Partial Module Print00
                 CurrentY = CurrentY + myFontSizef.Height * 2
             End If
         End With
+        drwPen.Dispose()
     End Sub
     Sub MkFootder(ByRef imgprt As String)
         ' Any position above 28 units becomes 27 units. For example, with Prt.unit = 10, a

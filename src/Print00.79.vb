@@ -144,6 +144,7 @@ Partial Module Print00
         CurrentY = CurrentY + y0 * 1.2
         Lprint(imgprt, "   (3) 平均粒径Ｄ50が10mm以下で、かつ10％粒径Ｄ10が1mm以下である土層。",
                                                            drwFont12, 1)
+        P.Dispose()
 
     End Sub
 End Module

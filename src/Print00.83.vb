@@ -82,6 +82,7 @@ Partial Module Print00
 
             ' Moving down by the image height plus one line puts the caption below the figure.
             CurrentY = CurrentY + img.Height + h * 1
+            img.Dispose()
 
             Lprint(imgprt, "継ぎ手構造管路の管軸方向への挙動", drwFont12, 6.5)
             CurrentY = CurrentY + h * 1.8
@@ -100,6 +101,7 @@ Partial Module Print00
             .DrawImage(img, CurrentX, CurrentY, img.Width, img.Height)
 
             CurrentY = CurrentY + img.Height + h * 1
+            img.Dispose()
 
             Lprint(imgprt, "許容沈下量の算定", drwFont12, 8.5)
             CurrentY = CurrentY + h * 1.8
@@ -120,6 +122,7 @@ Partial Module Print00
 
             Lprint(imgprt, "Ｌs；可とうボックスカルバート設定間隔 (m) ", drwFont12, 5.5)
         End With
+        pen.Dispose()
 
     End Sub
 
@@ -333,6 +336,7 @@ Partial Module Print00
 
             CurrentY = CurrentY + h * 3
         End With
+        pen.Dispose()
 
     End Sub
 
