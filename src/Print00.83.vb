@@ -259,7 +259,7 @@ Partial Module Print00
                             End If
                             Cprint(imgprt, "tan(", drwFont12, xPos, xPos)
                             If K > 2 Then
-                                Cprint(imgprt, Trim(Str(K - 2)) & "×", drwFont12, xPos, xPos)
+                                Cprint(imgprt, Trim(Str(K - 1)) & "×", drwFont12, xPos, xPos)
                             End If
                             If K > 1 Then
                                 Cprint(imgprt, DataFMT(Jisin_Renamed(M).T_a(1), 3, 5, 5) & "＋", drwFont12, xPos, xPos)
@@ -278,7 +278,7 @@ Partial Module Print00
                         For K = n3 To 1 Step -1
                             Cprint(imgprt, "＋tan(", drwFont12, xPos, xPos)
                             If K > 2 Then
-                                Cprint(imgprt, Trim(Str(K - 2)) & "×", drwFont12, xPos, xPos)
+                                Cprint(imgprt, Trim(Str(K - 1)) & "×", drwFont12, xPos, xPos)
                             End If
                             If K > 1 Then
                                 Cprint(imgprt, DataFMT(Jisin_Renamed(M).T_a(1), 3, 5, 5) & "＋", drwFont12, xPos, xPos)
