@@ -62,4 +62,42 @@ Public Class CalcTests
         recalculate(0, "8")
         Assert.Equal({0.0, 0.0, 0.0, 0.0}, {Jisin_Renamed(0).δsmax(0), Jisin_Renamed(0).δsmaxa(0), Jisin_Renamed(0).smax_Out(0), C_data(0).DE(0)})
     End Sub
+
+    ''' <summary>
+    ''' 液状化後の沈下 case 2 (Blen) sums 5% of every layer with 0 < FL ≤ 1, the top layer too.
+    ''' </summary>
+    <Fact>
+    Public Sub CaseTwoSettlementCountsTheTopLayer()
+        EnterDesign(1, True)
+        Dim j0 = Forms.joken0DLg
+        j0.Show()
+        j0.chkList(1).Checked = True
+        j0.cmdOK.PerformClick()
+        Dim j3 = Forms.Joken3Dlg
+        j3.Show()
+        j3.Txtliquid(1).Text = "20"
+        j3.cmdOK.PerformClick()
+        Calculate()
+        ' The 6 m sand on top liquefies; the gravel below is not assessed.
+        Assert.Equal(6.0 * 0.05, Jisin_Renamed(0).δsmax(1), 12)
+    End Sub
+
+    ''' <summary>
+    ''' 計算実行 again: the joint rotation per unit load divides the opening by the lever arm of the
+    ''' weaker face chosen in this run, here the top one, whose arm differs from the side's once a
+    ''' tendon row is added off centre.
+    ''' </summary>
+    <Fact>
+    Public Sub RecalculatedRotationUsesTheWeakerFacesLeverArm()
+        EnterDesign()
+        Dim p2 = Forms.Join2Dlg
+        p2.Show()
+        p2.Txt_xy(0).Text = "1.000" : p2.Txt_xy(1).Text = "2.500"
+        p2.cmdAdd.PerformClick()
+        p2.cmdOK.PerformClick()
+        Calculate()
+        Calculate()
+        Assert.Equal(0S, SpS(0).flag)
+        Assert.Equal(SpS(0).Derta_d / (SpS(0).D(SpS(0).Pc_Cnt - 1) - SpS(0).Kai), SpS(0).Seita, 15)
+    End Sub
 End Class

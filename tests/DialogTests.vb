@@ -88,4 +88,18 @@ Public Class DialogTests
         SysLoadData()
         Assert.Equal(before, rows())
     End Sub
+
+    ''' <summary>ＰＣ鋼材既定値: 追加 with an empty strength box asks for it and adds no row.</summary>
+    <Fact>
+    Public Sub SteelRowWithEmptyStrengthIsNotAdded()
+        Start()
+        With Forms.Sys1Dlg
+            .Show()
+            Dim rows = .ListView1.Items.Count
+            .TxtS1(0).Text = "新鋼材" : .TxtS1(1).Text = "N" : .TxtS1(2).Text = ""
+            Closing(AddressOf .cmdAdd.PerformClick)
+            Assert.Equal(rows, .ListView1.Items.Count)
+            .Close()
+        End With
+    End Sub
 End Class

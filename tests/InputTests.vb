@@ -42,7 +42,10 @@ Public Class InputTests
         Assert.Equal(2S, LevelFlag)
         j0.Opt_lvl(0).Checked = True
         Assert.False(j0.frmLVL2.Visible)
-        j0.Close()
+        ' 取消 puts back the level the option changed.
+        j0.Opt_lvl(1).Checked = True
+        j0.cmdCancel.PerformClick()
+        Assert.Equal(1S, LevelFlag)
     End Sub
 
     ''' <summary>
@@ -102,5 +105,23 @@ Public Class InputTests
         Next
         Assert.True(stored(0) < first)
         Assert.Equal(stored(1), stored(0))
+    End Sub
+
+    ''' <summary>
+    ''' 鋼材配置: 計算 places the rows from the distance typed, and 取消 leaves the saved rows and
+    ''' distance as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub CalculatedRowsAreSavedOnlyBySetting()
+        EnterDesign()
+        Dim saved = {PCXY_data(0).D(0), PCXY_data(1).D(0), P_Size.C_dist}
+        Dim p2 = Forms.Join2Dlg
+        p2.Show()
+        p2.Txt_xy(11).Text = CStr(P_Size.C_dist + 100)
+        p2.cmdCalc.PerformClick()
+        Dim shown = CDbl(p2.ListViewXY.Items(0).Text)
+        p2.cmdCancel.PerformClick()
+        Assert.NotEqual(saved(0), shown)
+        Assert.Equal(saved, {PCXY_data(0).D(0), PCXY_data(1).D(0), P_Size.C_dist})
     End Sub
 End Class
