@@ -127,12 +127,7 @@ Friend Class Sys1Dlg
         ' Diameter and area are required only for types without "丸棒". Those types use the separate
         ' diameter table instead.
         If InStr(TxtS1(0).Text, "丸棒") = 0 Then
-            TxtS1(7).Visible = True
-            TxtS1(8).Visible = True
-            LblA(2).Visible = True
-            LblA(3).Visible = True
-            LblA(13).Visible = True
-            LblA(4).Visible = True
+            ShowKeiAP(True)
             If Not IsNumeric(TxtS1(7).Text) OrElse CDbl(TxtS1(7).Text) <= 0 Then
                 MsgBox("「径」を正しく入力して下さい。")
                 Exit Sub
@@ -244,12 +239,7 @@ Friend Class Sys1Dlg
             Exit Sub
         End If
         If InStr(TxtS1(0).Text, "丸棒") = 0 Then
-            TxtS1(7).Visible = True
-            TxtS1(8).Visible = True
-            LblA(2).Visible = True
-            LblA(3).Visible = True
-            LblA(13).Visible = True
-            LblA(4).Visible = True
+            ShowKeiAP(True)
             If Not IsNumeric(TxtS1(7).Text) OrElse CDbl(TxtS1(7).Text) <= 0 Then
                 MsgBox("「径」を正しく入力して下さい。")
                 Exit Sub
@@ -405,6 +395,15 @@ Friend Class Sys1Dlg
             eventArgs.Handled = True
         End If
     End Sub
+    ''' <summary>Shows or hides the diameter and area boxes with their labels.</summary>
+    Private Sub ShowKeiAP(ByVal shown As Boolean)
+        TxtS1(7).Visible = shown
+        TxtS1(8).Visible = shown
+        LblA(2).Visible = shown
+        LblA(3).Visible = shown
+        LblA(13).Visible = shown
+        LblA(4).Visible = shown
+    End Sub
     Private Sub ListView1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.Click
 
         Dim i As Integer
@@ -423,24 +422,14 @@ Friend Class Sys1Dlg
                 ' A "丸棒" row has no diameter or area of its own. The two boxes and their labels
                 ' are hidden, and CmdKei opens the diameter table instead.
                 If InStr(TxtS1(0).Text, "丸棒") <> 0 Then
-                    TxtS1(7).Visible = False
-                    TxtS1(8).Visible = False
-                    LblA(2).Visible = False
-                    LblA(3).Visible = False
-                    LblA(13).Visible = False
-                    LblA(4).Visible = False
+                    ShowKeiAP(False)
                     CmdKei.Enabled = True
                 Else
                     TxtS1(7).Text = Format(CDbl(ListView1.Items(i - 1).SubItems(7).Text), "##0.0")
 
                     TxtS1(8).Text = Format(CDbl(ListView1.Items(i - 1).SubItems(8).Text), "###0.00")
 
-                    TxtS1(7).Visible = True
-                    TxtS1(8).Visible = True
-                    LblA(2).Visible = True
-                    LblA(3).Visible = True
-                    LblA(13).Visible = True
-                    LblA(4).Visible = True
+                    ShowKeiAP(True)
                     CmdKei.Enabled = False
                 End If
                 irecno = i
