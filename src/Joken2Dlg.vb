@@ -419,7 +419,7 @@ Chk_Return1:
             temp = 2
         End If
         If P_Size.T1 <> Val(TxtSize(4).Text) Then
-            P_Size.T1 = TxtSize(4).Text
+            P_Size.T1 = Val(TxtSize(4).Text)
             temp = 2
         End If
         If P_Size.T2 <> Val(TxtSize(5).Text) Then
@@ -443,18 +443,18 @@ Chk_Return1:
                 Inro.θha(i, 0) = 0
                 Inro.θva(i, 0) = 0
             Next
-            If Inro.θha_rad(0) <> Val(TxtZai(21).Text) Then
+            If Inro.θha_rad(0) <> Val(TxtZai(21).Text) * 3.14159265358979 / 180 Then
                 ' Converts degrees to radians. For example, 30 degrees becomes 30 *
                 ' 3.14159265358979 / 180 = 0.5236.
                 Inro.θha_rad(0) = Val(TxtZai(21).Text) * 3.14159265358979 / 180
-                Change_rad(Inro.θha_rad(0), Inro.θha(0, 0), Inro.θha(1, 0), Inro.θha(2, 0))
                 If temp = 0 Then temp = 1
             End If
-            If Inro.θva_rad(0) <> Val(TxtZai(22).Text) Then
+            Change_rad(Inro.θha_rad(0), Inro.θha(0, 0), Inro.θha(1, 0), Inro.θha(2, 0))
+            If Inro.θva_rad(0) <> Val(TxtZai(22).Text) * 3.14159265358979 / 180 Then
                 Inro.θva_rad(0) = Val(TxtZai(22).Text) * 3.14159265358979 / 180
-                Change_rad(Inro.θva_rad(0), Inro.θva(0, 0), Inro.θva(1, 0), Inro.θva(2, 0))
                 If temp = 0 Then temp = 1
             End If
+            Change_rad(Inro.θva_rad(0), Inro.θva(0, 0), Inro.θva(1, 0), Inro.θva(2, 0))
             If LevelFlag = 2 Then
                 If Inro.δa_s(1) <> Val(TxtZai(20).Text) Then
                     Inro.δa_s(1) = Val(TxtZai(20).Text) : If temp = 0 Then temp = 1
@@ -466,16 +466,16 @@ Chk_Return1:
                     Inro.θha(i, 1) = 0
                     Inro.θva(i, 1) = 0
                 Next
-                If Inro.θha_rad(1) <> Val(TxtZai(23).Text) Then
+                If Inro.θha_rad(1) <> Val(TxtZai(23).Text) * 3.14159265358979 / 180 Then
                     Inro.θha_rad(1) = Val(TxtZai(23).Text) * 3.14159265358979 / 180
-                    Change_rad(Inro.θha_rad(1), Inro.θha(0, 1), Inro.θha(1, 1), Inro.θha(2, 1))
                     If temp = 0 Then temp = 1
                 End If
-                If Inro.θva_rad(1) <> Val(TxtZai(24).Text) Then
+                Change_rad(Inro.θha_rad(1), Inro.θha(0, 1), Inro.θha(1, 1), Inro.θha(2, 1))
+                If Inro.θva_rad(1) <> Val(TxtZai(24).Text) * 3.14159265358979 / 180 Then
                     Inro.θva_rad(1) = Val(TxtZai(24).Text) * 3.14159265358979 / 180
-                    Change_rad(Inro.θva_rad(1), Inro.θva(0, 1), Inro.θva(1, 1), Inro.θva(2, 1))
                     If temp = 0 Then temp = 1
                 End If
+                Change_rad(Inro.θva_rad(1), Inro.θva(0, 1), Inro.θva(1, 1), Inro.θva(2, 1))
             End If
             If cmb_sck.SelectedIndex <> Zai.Index Then
                 Zai.Index = cmb_sck.SelectedIndex : If temp = 0 Then temp = 1

@@ -177,7 +177,7 @@ Partial Module Print00
                               + DataFMT(Define.SpS(flag).Ie, 5, 8, 5) + " m^4", drwFont12, 4.0#)
                 If flag = 3 Then
                     CurrentY = CurrentY + temp_Renamed * 2
-                    If Define.SpS(1).flag = 1 Then
+                    If Define.SpS(0).flag = 0 Then
                         Lprint(imgPrt, "①の左側壁のコンクリートを圧縮断面になる方を作用して、以下検討を行う。", drwFont12, 2.0#)
                     Else
                         Lprint(imgPrt, "②の右側壁", drwFont12, 2.0#)

@@ -424,9 +424,9 @@ Partial Module Print00
                 CurrentY = CurrentY + fb * 2
 
                 Cprint(imgprt, "従って　δ＝" & DataFMT(Jisin_Renamed(L).δRyu, 3, 7, 5) & " m ", drwFont12, 4, xp2)
-                ' Here only smax_Out(0) decides the sign. Ryukato(2) is nonzero throughout this
-                ' section.
-                If Jisin_Renamed(L).smax_Out(0) = 1 Then
+                ' The sign compares δ with the increased count's δa(2); the count was raised until
+                ' δ no longer exceeded it.
+                If Jisin_Renamed(L).δRyu > Jisin_Renamed(L).δRyua(2) Then
                     Cprint(imgprt, "≧", drwFont12, xp2, xp2)
                 Else
                     Cprint(imgprt, "＜", drwFont12, xp2, xp2)
@@ -435,7 +435,7 @@ Partial Module Print00
                 Cprint(imgprt, "δa＝" & DataFMT(Jisin_Renamed(L).δRyua(2), 3, 7, 5) & " m", drwFont12, xp2, xp2)
 
                 ' The verdict text in this branch is fixed; only the comparison sign above depends
-                ' on smax_Out(0).
+                ' on δ and δa(2).
                 Cprint(imgprt, "となり、安全である。", drwFont12, xp2, xp2)
                 CurrentY = CurrentY + fb * 2
                 ' The printed spacing is Rlen/(n-1) using the increased count. For example, 50 m

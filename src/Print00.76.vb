@@ -264,7 +264,7 @@ Partial Module Print00
             CurrentY = FILOPEN.TMARGIN + myFontSizef.Height * 2
             CurrentX = FILOPEN.LMARGIN + Prt.unit * 1.0#
             If Pagefmt = 0 Then
-                If LevelFlag = 2 And PageCount >= 6 And S_data.SvChack = 1 Then
+                If LevelFlag = 2 And PageCount >= 6 And S_data.SvChack = 1 And P_Size.Kozo <> 2 Then
                     Lprint(imgprt, "Page ：" & Str(PageCount - 1), drwFont9, 16.0#)
                 Else
                     Lprint(imgprt, "Page ：" & Str(PageCount), drwFont9, 16.0#)

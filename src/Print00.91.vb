@@ -481,12 +481,9 @@ Partial Module Print00
                 'UPGRADE_WARNING: オブジェクト LevelFlag の既定のプロパティを解決できませんでした。詳細についてはク
                 If LevelFlag = 2 Then
                     Lprint(imgprt, DataFMTH(Define.Inro.δh(1), 2, 7, 5), drwFont11, 11.4#)
-                    ' In this layout the level 2 pull-out checks compare against δa(1), while
-                    ' level 1 uses δa_s(0). The other layout uses δa_s(1) for level 2, so the two
-                    ' branches give different judgements and are not interchangeable.
-                    Lprint(imgprt, DataFMTH(Define.Inro.δa(1), 1, 4, 5), drwFont11, 15.1#)
+                    Lprint(imgprt, DataFMTH(Define.Inro.δa_s(1), 1, 4, 5), drwFont11, 15.1#)
 
-                    If Define.Inro.δh(1) > Define.Inro.δa(1) Then
+                    If Define.Inro.δh(1) > Define.Inro.δa_s(1) Then
                         Lprint(imgprt, "NG", drwFont11, 17.3#)
                     Else
                         Lprint(imgprt, "OK", drwFont11, 17.3#)
@@ -514,8 +511,8 @@ Partial Module Print00
                 'UPGRADE_WARNING: オブジェクト LevelFlag の既定のプロパティを解決できませんでした。詳細についてはク
                 If LevelFlag = 2 Then
                     Lprint(imgprt, DataFMTH(Define.Inro.δv(1), 2, 7, 5), drwFont11, 11.4#)
-                    Lprint(imgprt, DataFMTH(Define.Inro.δa(1), 1, 4, 5), drwFont11, 15.1#)
-                    If Define.Inro.δv(1) > Define.Inro.δa(1) Then
+                    Lprint(imgprt, DataFMTH(Define.Inro.δa_s(1), 1, 4, 5), drwFont11, 15.1#)
+                    If Define.Inro.δv(1) > Define.Inro.δa_s(1) Then
                         Lprint(imgprt, "NG", drwFont11, 17.3#)
                     Else
                         Lprint(imgprt, "OK", drwFont11, 17.3#)

@@ -97,10 +97,10 @@ Friend Class Prtimage
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         If KeyCode = System.Windows.Forms.Keys.PageUp Then
-            ' PageUp moves only while the count is 0 or more, so the lowest page it reaches is -1.
+            ' PageUp moves only while the count is above StartPage, the first page of the list.
             ' The new box text raises TextChanged, which repaints. At a limit the text does not
             ' change and no repaint follows.
-            If PageCount >= 0 Then
+            If PageCount > StartPage Then
                 PicHead.CreateGraphics.Clear(PicHead.BackColor)
                 PageCount = PageCount - 1 '印刷ページカウントをデクリメント
                 PageFlag = -1   '矢印キーフラグをセット
@@ -944,9 +944,9 @@ Friend Class Prtimage
                 PageFlag = 1
         End Select
         ' Under LevelFlag 2 with SvChack 1, the simplified branch of PageDisp draws nothing for
-        ' page 6, so the menu steps over it in both directions. Pressing next from page 5 lands on
-        ' 7.
-        If LevelFlag = 2 And PageCount = 6 And S_data.SvChack = 1 Then
+        ' page 6 except in the Kozo 2 list, so the menu steps over it in both directions. Pressing
+        ' next from page 5 lands on 7.
+        If LevelFlag = 2 And PageCount = 6 And S_data.SvChack = 1 And P_Size.Kozo <> 2 Then
             If Index = 0 Then
                 PageCount = PageCount - 1
             Else
@@ -955,7 +955,7 @@ Friend Class Prtimage
         End If
         ' From page 6 on, the box shows one less than PageCount, so the numbers the user sees stay
         ' consecutive: PageCount 7 is shown as 6.
-        If LevelFlag = 2 And PageCount >= 6 And S_data.SvChack = 1 Then
+        If LevelFlag = 2 And PageCount >= 6 And S_data.SvChack = 1 And P_Size.Kozo <> 2 Then
             TxtPage.Text = Format(PageCount - 1) '印刷ページ番号を表示
         Else
             TxtPage.Text = Format(PageCount) '印刷ページ番号を表示
@@ -1000,7 +1000,7 @@ Friend Class Prtimage
         Else
             ' A typed number goes to that page. When mnuPage_Click steps over page 6, the box shows
             ' one less than PageCount from there on. DispCount is only ever set to 0.
-            If Val(TxtPage.Text) <> PageCount Then PageCount = Math.Min(EndPage, Val(TxtPage.Text) + If(LevelFlag = 2 And Val(TxtPage.Text) >= 6 And S_data.SvChack = 1, 1, 0))
+            If Val(TxtPage.Text) <> PageCount Then PageCount = Math.Min(EndPage, Val(TxtPage.Text) + If(LevelFlag = 2 And Val(TxtPage.Text) >= 6 And S_data.SvChack = 1 And P_Size.Kozo <> 2, 1, 0))
             If PageCount + DispCount = StartPage Then
                 mnuPage(0).Enabled = False
                 mnuPage(1).Enabled = True

@@ -348,7 +348,7 @@ Partial Module basPrintPC
             SetTextToBookmark("S0502_Ier01", FormatNumber(SpS(3).Ie, "#,##0.00000"))
 
             '== ④ 鉄筋位置における圧縮ひずみの算定 ==
-            SetTextToBookmark("S0502_LR01", IIf(SpS(1).flag = 1, "①左側壁", "②右側壁"))
+            SetTextToBookmark("S0502_LR01", IIf(SpS(0).flag = 0, "①左側壁", "②右側壁"))
             'ピッチの長さＹｃ（Ｌp）
             SetTextToBookmark("S0502_Yc02", FormatNumber(SpS(SpS(0).flag).Len_Renamed, "#,##0.00000"))
             'Ｉ_e（Ｉ_e+Ｉ_s) ―③

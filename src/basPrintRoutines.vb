@@ -1229,23 +1229,23 @@ Module basPrintRoutines
                         p_txtstyleL.Top = avPos(1).Top + 45 + 5 + sng(0) * sngYuuyoussuu + (C_data(i).h * sngYuuyoussuu - 35) / 2
                         p_txtstyleL.Width = avPosX(1) - 5
                         p_txtstyleL.Height = 35
-                        ' An EQ field with \f(a,b) shows a stacked fraction. The field goes in at
-                        ' the bookmark range, and any error from it is ignored.
-                        vnItem.Add(basPrintRoutines.SetFieldToBookmark(a_strBookmark, "eq \f(1,6)"))
+                        ' An EQ field with \f(a,b) shows a stacked fraction. The field goes in a
+                        ' text box in the cell, and any error from it is ignored.
+                        vnItem.Add(basPrintRoutines.SetFieldToTextBox(a_strBookmark, p_txtstyleL, "eq \f(1,6)", "Right"))
 
                     Case 2 / 6
                         p_txtstyleL.Left = avPos(1).Left + 25 + 6 * avPosX(1)
                         p_txtstyleL.Top = avPos(1).Top + 45 + 5 + sng(0) * sngYuuyoussuu + (C_data(i).h * sngYuuyoussuu - 35) / 2
                         p_txtstyleL.Width = avPosX(1) - 5
                         p_txtstyleL.Height = 35
-                        vnItem.Add(basPrintRoutines.SetFieldToBookmark(a_strBookmark, "eq \f(1,3)"))
+                        vnItem.Add(basPrintRoutines.SetFieldToTextBox(a_strBookmark, p_txtstyleL, "eq \f(1,3)", "Right"))
 
                     Case 4 / 6
                         p_txtstyleL.Left = avPos(1).Left + 25 + 6 * avPosX(1)
                         p_txtstyleL.Top = avPos(1).Top + 45 + 5 + sng(0) * sngYuuyoussuu + (C_data(i).h * sngYuuyoussuu - 35) / 2
                         p_txtstyleL.Width = avPosX(1) - 5
                         p_txtstyleL.Height = 35
-                        vnItem.Add(basPrintRoutines.SetFieldToBookmark(a_strBookmark, "eq \f(2,3)"))
+                        vnItem.Add(basPrintRoutines.SetFieldToTextBox(a_strBookmark, p_txtstyleL, "eq \f(2,3)", "Right"))
 
                     Case 6 / 6
                         p_txtstyleL.Left = avPos(1).Left + 25 + 6 * avPosX(1)

@@ -124,4 +124,24 @@ Public Class InputTests
         Assert.NotEqual(saved(0), shown)
         Assert.Equal(saved, {PCXY_data(0).D(0), PCXY_data(1).D(0), P_Size.C_dist})
     End Sub
+
+    ''' <summary>
+    ''' 製品形状 設定 with nothing changed keeps the result and the bend angles in degrees,
+    ''' minutes and seconds. A pasted size with a trailing letter is stored as the number the
+    ''' checks read.
+    ''' </summary>
+    <Fact>
+    Public Sub UnchangedSettingKeepsTheResult()
+        EnterDesign(2, line:="IB")
+        Forms.Joken2Dlg.Show()
+        Forms.Joken2Dlg.cmdOK.PerformClick()
+        Assert.Equal(1S, Calcflag)
+        Assert.Equal({0S, 19S, 50S}, {Inro.θha(0, 0), Inro.θha(1, 0), Inro.θha(2, 0)})
+        Assert.Equal({0S, 39S, 40S}, {Inro.θha(0, 1), Inro.θha(1, 1), Inro.θha(2, 1)})
+        Dim j2 = Forms.Joken2Dlg
+        j2.Show()
+        Closing(Sub() j2.TxtSize(4).Text = "300a")
+        j2.cmdOK.PerformClick()
+        Assert.Equal(300.0, P_Size.T1)
+    End Sub
 End Class

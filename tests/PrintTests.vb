@@ -52,7 +52,7 @@ Public Class PrintTests
     ''' One print job of the chosen pages as PrintDocument1 runs it. Every sheet must carry a
     ''' page; returns the body page number of each sheet (0 for the title and contents).
     ''' </summary>
-    Private Shared Function PrintJob(ByVal first As Short, ByVal last As Short) As List(Of Integer)
+    Private Shared Function PrintJob(ByVal first As Short, ByVal last As Short, Optional ByVal inks As List(Of Integer) = Nothing) As List(Of Integer)
         Dim m = Forms.StartMain, e As PrintPageEventArgs, pages As New List(Of Integer)
         BeginPage = first
         LastPage = last
@@ -66,6 +66,7 @@ Public Class PrintTests
                 Handler(GetType(StartMain), "PrintDocument1_PrintPage").Invoke(m, {m.PrintDocument1, e})
                 Assert.True(Body(b, "Printer") > 0, "sheet " & pages.Count + 1 & " is blank")
                 pages.Add(PageCount)
+                If inks IsNot Nothing Then inks.Add(Body(b, "Printer"))
             End Using
         Loop While e.HasMorePages
         Handler(GetType(StartMain), "PrintDocument1_EndPrint").Invoke(m, {m.PrintDocument1, New PrintEventArgs})
@@ -148,5 +149,41 @@ Public Class PrintTests
         PageCount = 1
         Forms.Prtimage.TxtPage.Text = "12"
         Assert.Equal(12, PageCount)
+    End Sub
+
+    ''' <summary>
+    ''' 管体 (IB), level 2, Sv given: PageUp stops at page 1, the first page of this list, and
+    ''' 次ページ from page 5 goes on to page 6, 断面の性質, which this list does not leave out.
+    ''' </summary>
+    <Fact>
+    Public Sub BodyPagesStepOneByOne()
+        EnterDesign(2, line:="IB")
+        S_data.SvChack = 1
+        Dim f = Forms.Prtimage
+        ' As Prtimage_Load sets it for this list after its hardware-lock check.
+        GetType(Prtimage).GetField("StartPage", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 1S)
+        PageCount = 1
+        Handler(GetType(Prtimage), "Prtimage_KeyDown").Invoke(f, {f, New KeyEventArgs(Keys.PageUp)})
+        Assert.Equal(1S, PageCount)
+        PageCount = 5
+        f.mnuPage_Click(f.mnuPage(1), EventArgs.Empty)
+        Assert.Equal(6S, PageCount)
+        Assert.Equal("6", f.TxtPage.Text)
+    End Sub
+
+    ''' <summary>
+    ''' 管体 (IB), level 2, printed page 13: the level 2 pull-outs are judged against their
+    ''' allowance δa_s(1), as the preview, 結果 and the Word report judge them, not against the
+    ''' joint opening δa(1).
+    ''' </summary>
+    <Fact>
+    Public Sub PrintedPullOutsAreJudgedAgainstTheirAllowance()
+        EnterDesign(2, line:="IB")
+        SelectMenu()
+        Dim inks As New List(Of Integer)
+        PrintJob(13, 13, inks)
+        Inro.δa(1) = 999
+        PrintJob(13, 13, inks)
+        Assert.Equal(inks(0), inks(1))
     End Sub
 End Class

@@ -27,6 +27,8 @@ Public Class WordTests
         ' Values beyond ±9,999,999 are written in scientific form with six decimals.
         Dim ea = report.First(Function(l) l.StartsWith("S0501_EAeq10" & vbTab)).Split(vbTab)(1)
         Assert.Matches("^[1-9]\.\d{6}E\+\d\d$", ea)
+        ' The sand's level 2 factor of 1/3 stands as a fraction in its cell of the FL table.
+        Assert.Contains(report, Function(l) l.StartsWith("S1111_Image02" & vbTab & "Text Box") And l.EndsWith("{eq \f(1,3)}"))
     End Sub
 
     ''' <summary>The soil figure (図2－1) labels each layer with its own thickness: 3 m and 5 m.</summary>
@@ -39,7 +41,7 @@ Public Class WordTests
 
     ''' <summary>
     ''' 二連, 5-2 ② 右側壁: the table lists the rows the calculation filled in SpS(3), then their
-    ''' total, the last row it filled.
+    ''' total, the last row it filled. The right wall has the smaller Ie, so ④ names it.
     ''' </summary>
     <Fact>
     Public Sub TwoCellRightWallTableEndsWithTheCalculatedTotal()
@@ -48,5 +50,6 @@ Public Class WordTests
         Dim report = WordReport("PC01.txt")
         Assert.Contains("S0502_R_Acr" & Format(total, "00") & vbTab & Format(SpS(3).t_Array(total - 1, 0), "#,##0.00000"), report)
         Assert.Contains("S0502_R_Acr12" & vbTab & Format(SpS(3).t_Array(total, 0), "#,##0.00000"), report)
+        Assert.Contains("S0502_LR01" & vbTab & "②右側壁", report)
     End Sub
 End Class
